@@ -1,0 +1,67 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbviewcalamount As System.Windows.Forms.RadioButton
+    Friend WithEvents expensemenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents EditItemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteItemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents incomemmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents shopmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbbillname As System.Windows.Forms.Label
+    Friend WithEvents lbbillmethod As System.Windows.Forms.Label
+    Friend WithEvents lbbillaccount As System.Windows.Forms.Label
+    Friend WithEvents lbbillfrequency As System.Windows.Forms.Label
+    Friend WithEvents lbbillamount As System.Windows.Forms.Label
+    Friend WithEvents lbbillcategory As System.Windows.Forms.Label
+    Friend WithEvents lbbillnd As System.Windows.Forms.Label
+    Friend WithEvents lbbillld As System.Windows.Forms.Label
+    Friend WithEvents lbincomename As System.Windows.Forms.Label
+    Friend WithEvents lbincomemethod As System.Windows.Forms.Label
+    Friend WithEvents lbincomeaccount As System.Windows.Forms.Label
+    Friend WithEvents lbinced As System.Windows.Forms.Label
+    Friend WithEvents lbincsd As System.Windows.Forms.Label
+    Friend WithEvents lbbincomeamount As System.Windows.Forms.Label
+    Friend WithEvents lbincomecategory As System.Windows.Forms.Label
+    Friend WithEvents lbincomefrequency As System.Windows.Forms.Label
+    Friend WithEvents lbshopcategory As System.Windows.Forms.Label
+    Friend WithEvents lbshquantity As System.Windows.Forms.Label
+    Friend WithEvents lbstorename As System.Windows.Forms.Label
+    Friend WithEvents lbshopprice As System.Windows.Forms.Label
+    Friend WithEvents lbshopitmname As System.Windows.Forms.Label
+    Friend WithEvents lbshitemfor As System.Windows.Forms.Label
+    Friend WithEvents lbnotetotle As System.Windows.Forms.Label
+    Friend WithEvents lbshopnotes As System.Windows.Forms.Label
+    Friend WithEvents ItemForDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lbincomenotetitle As System.Windows.Forms.Label
+    Friend WithEvents lbincomenote As System.Windows.Forms.Label
+    Friend WithEvents lbexpensenote As System.Windows.Forms.Label
+    Friend WithEvents statusbar As System.Windows.Forms.StatusStrip
+    Friend WithEvents sb1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents pbexpenses As System.Windows.Forms.PictureBox
+    Friend WithEvents pbincome As System.Windows.Forms.PictureBox
+    Friend WithEvents lbexp As System.Windows.Forms.Label
+    Friend WithEvents lbex As System.Windows.Forms.Label
+    Friend WithEvents lbin As System.Windows.Forms.Label
+    Friend WithEvents lbinc As System.Windows.Forms.Label
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents filterstrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnnew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip8 As System.Windows.Forms.ToolStrip
+    Friend WithEvents lbshowing As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel8 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStrip5 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsshowexpenses As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsshowincome As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents cbofilterstring As System.Windows.Forms.ComboBox
+    Friend WithEvents cbfiltertype As System.Windows.Forms.ComboBox
+    Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnfilter As System.Windows.Forms.ToolStripButton
+
+End Class

@@ -1,0 +1,61 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbshowonly As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnfilteroff As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents tsmonthoutlook As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DataGridViewImageColumn6 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents calendarback As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents mon As System.Windows.Forms.Label
+    Friend WithEvents tues As System.Windows.Forms.Label
+    Friend WithEvents wed As System.Windows.Forms.Label
+    Friend WithEvents thur As System.Windows.Forms.Label
+    Friend WithEvents fri As System.Windows.Forms.Label
+    Friend WithEvents sat As System.Windows.Forms.Label
+    Friend WithEvents sun As System.Windows.Forms.Label
+    Friend WithEvents lbcaldate As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
+    Friend WithEvents syncbutton As System.Windows.Forms.PictureBox
+    Friend WithEvents btnedit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btndelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lbladdnewitem As System.Windows.Forms.Label
+    Public WithEvents Ds As Global.DalroLor.ds
+    Public WithEvents IncomeBindingSource As System.Windows.Forms.BindingSource
+    Public WithEvents BillsBindingSource As System.Windows.Forms.BindingSource
+    Public WithEvents ShoppingBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents lbexpensenotetitle As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents pnnoitems As System.Windows.Forms.Panel
+    Friend WithEvents lbnoitms As System.Windows.Forms.Label
+    Friend WithEvents PaidDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents btnnewitm As System.Windows.Forms.Button
+    Friend WithEvents tsregistered As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents cmshopcols As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ItemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmshicn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BoughtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuantityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CategoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PriceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecipientToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TotalCostToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SizeToFitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FillToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmbillcolums As System.Windows.Forms.ContextMenuStrip
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents IconToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExpeenseNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AmountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MethodToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PatternToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MonthlyAmountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CategoryToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbillsizetofit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbillfill As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmincomecols As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents IconToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IncomeNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AmountToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccountToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MethodToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PatternToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MonthlyAmountToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CategoryToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartDateToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotesToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsincomefit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsincomefill As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DefaultViewToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DefaultViewToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DefaultViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rbyear As System.Windows.Forms.RadioButton
+    Friend WithEvents rbmonth As System.Windows.Forms.RadioButton
+    Friend WithEvents rbweek As System.Windows.Forms.RadioButton
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DeleteAllCheckedItemsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents tt As ToolTip
+    Friend WithEvents shopicon As DataGridViewImageColumn
+    Friend WithEvents shopbought As DataGridViewCheckBoxColumn
+    Friend WithEvents shopitm As DataGridViewTextBoxColumn
+    Friend WithEvents shopquantity As DataGridViewTextBoxColumn
+    Friend WithEvents shopstore As DataGridViewTextBoxColumn
+    Friend WithEvents shopitmcategory As DataGridViewTextBoxColumn
+    Friend WithEvents shopprice As DataGridViewTextBoxColumn
+    Friend WithEvents shopitemfor As DataGridViewTextBoxColumn
+    Friend WithEvents shoptotalcost As DataGridViewTextBoxColumn
+    Friend WithEvents shopnotes As DataGridViewTextBoxColumn
+End Class
