@@ -62,7 +62,7 @@ Public Class Form1
             loadedwm5color = getcurrentbasehue()
             setbackgrounds()
             'get show lose word
-            Dim regkey As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix")
+            Dim regkey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix")
             ' A missing "showlose" value defaults to 1, which reveals the word on a loss.
             shoeanswer = CBool(regkey.GetValue("showlose", 1))
             regkey.Close()
@@ -1141,7 +1141,7 @@ do_ur:
     ''' </summary>
     Public Function getcurrentbasehue() As Color
         Try
-            Dim regkey As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix")
+            Dim regkey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix")
             Dim scheme As Object = regkey.GetValue("scheme", Nothing)
             regkey.Close()
             If scheme = Nothing Then GoTo other
@@ -1291,7 +1291,7 @@ other:
         hidearray.Clear()
         ' Hidden categories are the value names under Disabled. The stored values are empty and
         ' unread.
-        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix\Disabled")
+        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix\Disabled")
         Dim keyname As String
         For Each keyname In rgkey.GetValueNames
             ' The unnamed default value is not a category.
@@ -1303,7 +1303,7 @@ other:
         rgkey.Close()
     End Sub
     Public Sub addwon()
-        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix")
+        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix")
         ' The count starts at 0 when the value is absent.
         Dim a As Long = rgkey.GetValue("gw", 0)
         a = a + 1
@@ -1312,7 +1312,7 @@ other:
     End Sub
 
     Public Sub addlost()
-        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix")
+        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix")
         ' The count starts at 0 when the value is absent.
         Dim a As Long = rgkey.GetValue("gl", 0)
         a = a + 1
@@ -1326,7 +1326,7 @@ other:
         End If
         'make new reg entry
         Dim keyname As String
-        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix\Disabled")
+        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix\Disabled")
         ' Deletes only the value named after this category.
         For Each keyname In rgkey.GetValueNames
             If keyname = catname Then
@@ -1344,7 +1344,7 @@ other:
         End If
         'make new reg entry
         Dim strh As String
-        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix\Disabled")
+        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix\Disabled")
         Dim keyname As String
         ' Rewrites the whole Disabled key from hidearray, so the registry and the list end
         ' identical.
@@ -1360,7 +1360,7 @@ other:
     Public Sub resethidden()
         hidearray.Clear()
         Dim keyname As String
-        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix\Disabled")
+        Dim rgkey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix\Disabled")
         For Each keyname In rgkey.GetValueNames
             rgkey.DeleteValue(keyname)
         Next

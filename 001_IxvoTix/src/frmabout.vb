@@ -117,7 +117,7 @@ Public Class frmabout
       MenuItem4.Enabled = False
       ' This must match the path getregkey reads, or the serial will not be found on the next
       ' start.
-      Dim rkey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix")
+      Dim rkey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix")
       rkey.SetValue("Key", TextBox1.Text)
       rkey.Close()
       MsgBox("Thank you for registering - all features now available", MsgBoxStyle.OkOnly, "successfully Registered")

@@ -7,7 +7,7 @@ Public Class frmsettings
     Private Sub frmsettings_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         'save setting to registry
         Try
-            Dim rg As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix")
+            Dim rg As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix")
             ' GetHashCode on the enum gives its integer value, so unchecked is stored as 0 and
             ' checked as 1.
             rg.SetValue("showlose", Me.Chshow.CheckState.GetHashCode)
@@ -32,7 +32,7 @@ Public Class frmsettings
     Private Sub frmsettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'check settings
         Try
-            Dim rg As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix")
+            Dim rg As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix")
             ' A missing value defaults to 1 (checked), which matches the designer default.
             Me.Chshow.CheckState = CInt(rg.GetValue("showlose", 1))
             rg.Close()
@@ -134,7 +134,7 @@ Public Class frmsettings
             Dim dresult As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show("Are you sure you want to reset the Scores?", "Reset Scores!", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button1)
             If dresult = Windows.Forms.DialogResult.Yes Then
                 ' The stored counts are zeroed only after the player answers Yes.
-                Dim rg As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix")
+                Dim rg As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix")
                 rg.SetValue("gw", 0)
                 rg.SetValue("gl", 0)
                 rg.Close()

@@ -15,6 +15,10 @@ Module main
   Public fileinvalid As New Collection
   Public registered As Boolean = False
 
+  Public Sub Main()
+    Application.Run(New Form1())
+  End Sub
+
 
   ''' <summary>
   ''' Returns the device owner name, or an empty string when the value is absent or the registry
@@ -40,7 +44,7 @@ Module main
     Dim strkey As String = ""
     Try
 
-      Dim RegKey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\IxvoTix")
+      Dim RegKey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.CreateSubKey("Software\IxvoTix")
 
       strkey = RegKey.GetValue("Key", "")
       RegKey.Close()
@@ -222,6 +226,6 @@ Module main
   ''' </summary>
   Public Function GetAppPath() As String
     Return System.IO.Path.GetDirectoryName( _
-  Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase) + Chr(92)
+  Reflection.Assembly.GetExecutingAssembly().Location) + Chr(92)
   End Function
 End Module
