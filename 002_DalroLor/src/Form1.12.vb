@@ -144,7 +144,7 @@ Partial Public Class Form1
         tsincomefill.Checked = True
         ' The income icon column is set back to its narrow width after switching to Fill.
         dgincome.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
-        imgincome.Width = 18
+        imgincome.Width = 20
     End Sub
 
     Private Sub tsincomefit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsincomefit.Click
@@ -686,6 +686,13 @@ Partial Public Class Form1
         charts = 3
         overview = 4
         calendar = 5
+    End Enum
+
+    Public Enum lnth As Integer
+        day = 0
+        week = 1
+        month = 2
+        year = 3
     End Enum
 
     Public Enum showtype As Integer

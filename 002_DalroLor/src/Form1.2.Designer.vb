@@ -34,7 +34,7 @@ Partial Class Form1
         '
         'ImageList1
         '
-        Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList1.Images.AddRange(New System.Drawing.Image() {My.Resources.icoincome, My.Resources.icoexpense, My.Resources.icoshop, My.Resources.imggraph, My.Resources.file})
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         Me.ImageList1.Images.SetKeyName(0, "icoincome.gif")
         Me.ImageList1.Images.SetKeyName(1, "icoexpense.gif")

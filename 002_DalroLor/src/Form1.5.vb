@@ -61,7 +61,7 @@ Partial Public Class Form1
         loadcolums()
         billsicon.Width = 18
 
-        imgincome.Width = 18
+        imgincome.Width = 20
         shopicon.Width = 20
         shopbought.Width = 22
         ' The overview is drawn again now that the grids hold the loaded rows.

@@ -247,6 +247,51 @@ Partial Public Class Form1
         End Try
     End Function
     ''' <summary>
+    ''' Returns the expense total at index 0 and the income total at index 1 for the day, week, month
+    ''' or year holding dt: each item's amount times the number of its due dates in that period, from
+    ''' getmonthpaydates. Like the grid sums in showoverview, an unregistered copy counts only the
+    ''' visible rows, and only the overview's account when one is chosen.
+    ''' </summary>
+    Public Function getday(ByVal dt As Date, ByVal period As lnth) As ArrayList
+        Dim first As Date = dt.Date
+        Dim last As Date = dt.Date
+        Select Case period
+            Case lnth.week
+                first = dt.Date.AddDays(-((7 + dt.DayOfWeek - Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek) Mod 7))
+                last = first.AddDays(6)
+            Case lnth.month
+                first = New Date(dt.Year, dt.Month, 1)
+                last = first.AddMonths(1).AddDays(-1)
+            Case lnth.year
+                first = New Date(dt.Year, 1, 1)
+                last = New Date(dt.Year, 12, 31)
+        End Select
+        Dim totals As New ArrayList
+        totals.Add(getperiodtotal(False, dgbills, "billsid", "billsamount", "billsaccount", first, last))
+        totals.Add(getperiodtotal(True, dgincome, "colincomeid", "colincamount", "colincomeaccount", first, last))
+        Return totals
+    End Function
+
+    Private Function getperiodtotal(ByVal income As Boolean, ByVal grid As DataGridView, ByVal idcol As String, ByVal amountcol As String, ByVal accountcol As String, ByVal first As Date, ByVal last As Date) As Decimal
+        Dim total As Decimal = 0
+        For Each row As DataGridViewRow In grid.Rows
+            If StartUpTest.registered = False AndAlso row.Visible = False Then Continue For
+            If overviewaccount <> "All Accounts" AndAlso row.Cells(accountcol).Value <> overviewaccount Then Continue For
+            Dim monthdate As New Date(first.Year, first.Month, 1)
+            Do While monthdate <= last
+                Dim dates As ArrayList = getmonthpaydates(income, row.Cells(idcol).Value, monthdate)
+                If dates IsNot Nothing Then
+                    For Each d As Date In dates
+                        If d.Date >= first AndAlso d.Date <= last Then total += CDec(row.Cells(amountcol).Value)
+                    Next
+                End If
+                monthdate = monthdate.AddMonths(1)
+            Loop
+        Next
+        Return total
+    End Function
+
+    ''' <summary>
     ''' Counts the Monday-to-Friday days among the DaysInMonth + 1 days that follow dt, leaving out
     ''' dt itself. For a 30-day month, 31 days are checked.
     ''' </summary>
@@ -322,7 +367,7 @@ Partial Public Class Form1
             shopnotes.Visible = key.GetValue("si10v", False).GetHashCode
             NotesToolStripMenuItem.Checked = key.GetValue("si10v", False).GetHashCode
             'income columns
-            imgincome.Width = 18
+            imgincome.Width = 20
             imgincome.Visible = key.GetValue("ci1v", True).GetHashCode
             IconToolStripMenuItem1.Checked = key.GetValue("ci1v", True).GetHashCode
             colincomename.Width = CInt(key.GetValue("ci2w", colincomename.Width))

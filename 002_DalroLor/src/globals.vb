@@ -354,7 +354,8 @@ Public Module StartUpTest
 
         Dim PathToSystemFolder As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.System)
 
-        If System.IO.File.Exists(PathToSystemFolder & "\rapi.dll") Then
+        ' Where there is no Windows system folder, the RAPI library beside the program stands for rapi.dll.
+        If System.IO.File.Exists(If(PathToSystemFolder = "", GetType(OpenNETCF.Desktop.Communication.RAPI).Assembly.Location, PathToSystemFolder & "\rapi.dll")) Then
             rapiinstalled = True
         Else
             rapiinstalled = False
@@ -369,7 +370,8 @@ Public Module StartUpTest
     Sub checknetframework()
         Dim PathToSystemFolder As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.System)
 
-        If System.IO.File.Exists(PathToSystemFolder & "\mscoree.dll") = False Then
+        ' Where there is no Windows system folder, the running runtime's core library stands for mscoree.dll.
+        If System.IO.File.Exists(If(PathToSystemFolder = "", GetType(Object).Assembly.Location, PathToSystemFolder & "\mscoree.dll")) = False Then
             Dim response As System.Windows.Forms.DialogResult
             response = MessageBox.Show("Error, 'SmartPhone Theme Organizer' requires Microst .Net Framework installed on your Computer, would you like to visit the download page now?", "Error Loading .Net Framework", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
             If response = Windows.Forms.DialogResult.Yes Then
@@ -386,6 +388,7 @@ Public Module StartUpTest
     Sub Main()
         checknetframework()
         checkactivesync()
+        Application.Run(Form1)
     End Sub
 
 End Module
