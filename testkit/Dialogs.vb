@@ -32,7 +32,13 @@ Public Class Dialogs
         seen.Add(f)
         Shown.Add(Describe(f))
         Dim reply As Action(Of Form) = If(answers.Count > 0, answers.Dequeue(), Sub(x) x.Close())
-        f.BeginInvoke(reply, f)
+        f.BeginInvoke(New Action(Sub()
+                                     Try
+                                         reply(f)
+                                     Catch ex As Exception
+                                         Shown.Add("error: " & ex.ToString())
+                                     End Try
+                                 End Sub))
     End Sub
 
     ''' <summary>The title, then the message of a message box or the texts of a form's labels.</summary>
@@ -74,6 +80,12 @@ Public Class Dialogs
         Next
         Return Nothing
     End Function
+
+    ''' <summary>Types into a field as a user does: focus first, so the field left behind is validated.</summary>
+    Public Shared Sub Type(ByVal field As Control, ByVal text As String)
+        field.Focus()
+        field.Text = text
+    End Sub
 
     ''' <summary>Lets queued events and timers run for a while.</summary>
     Public Shared Sub Pump(Optional ByVal ms As Integer = 200)

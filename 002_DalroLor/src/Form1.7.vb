@@ -179,7 +179,9 @@ Partial Public Class Form1
     End Sub
     '---------------------------------------
     Private Sub dgvshopping_RowsRemoved(sender As Object, e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles dgshopping.RowsRemoved
-        ' Totals are recomputed on every row removal.
+        ' Totals are recomputed on every row removal. Mono also removes the rows while the window is
+        ' disposed, when there is nothing left to total.
+        If Disposing Then Exit Sub
         updateshoppingdata()
     End Sub
     '---------------------------------------
@@ -531,12 +533,16 @@ Partial Public Class Form1
         ' The row is added before the dialog opens, so the form edits it. On cancel it is deleted
         ' again.
         newrow = IncomeBindingSource.AddNew
+        ' The dialog's date pickers can't show an empty date under Mono.
+        newrow("Start Date") = Today
+        newrow("End Date") = Today
+        newrow("last_updated") = Now
 
         If incomeform.ShowDialog = DialogResult.OK Then
             IncomeBindingSource.EndEdit()
-            ' The selected index is captured before saving and refreshing, then reselected
-            ' afterwards.
-            Dim selectedrow As Integer = dgincome.SelectedRows.Item(0).Index
+            ' The new row's index is captured before saving and refreshing, then reselected
+            ' afterwards. Mono's grid does not select the added row, so it is read from the binding source.
+            Dim selectedrow As Integer = IncomeBindingSource.Position
             savechanges()
             editmode = False
             updateincomedata()

@@ -560,9 +560,14 @@ Partial Public Class Form1
         ' The row is added before the dialog opens so the dialog edits it; it is deleted if the
         ' dialog is not confirmed.
         drv = CType(BillsBindingSource.AddNew, DataRowView)
+        ' The dialog's date pickers can't show an empty date under Mono.
+        drv("Start Date") = Today
+        drv("End Date") = Today
+        drv("last_updated") = Now
         If expnew.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' The selected index is taken before the refresh and reselected afterwards.
-            rowindex = dgbills.SelectedRows(0).Index
+            ' The new row's index is taken before the refresh and reselected afterwards. Mono's grid
+            ' does not select the added row, so it is read from the binding source.
+            rowindex = BillsBindingSource.Position
             BillsBindingSource.EndEdit()
             savechanges()
             editmode = False

@@ -213,6 +213,8 @@ Partial Public Class Form1
         ' The row is added before the dialog opens so the dialog can edit it. If the user cancels,
         ' the row is deleted again.
         newDRV = ShoppingBindingSource.AddNew
+        ' The dialog's date picker can't show an empty date under Mono.
+        newDRV("last_updated") = Now
         If (newForm.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
             ShoppingBindingSource.EndEdit()
             savechanges()

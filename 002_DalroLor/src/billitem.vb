@@ -158,6 +158,7 @@ Public Class billitem
         result = MessageBox.Show("Would you like to save the changes", "Save Changes", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
         If result = Windows.Forms.DialogResult.Yes Then
             dttoday.Value = Now()
+            writerow()
         Else
             ' Answering No rolls the controls back to the load-time snapshot. For a new item,
             ' Cancel tells the caller to drop it.
@@ -309,9 +310,11 @@ Public Class billitem
         End If
         ' Stamps the time into the last_updated binding.
         dttoday.Value = Now()
-        Me.DialogResult = Windows.Forms.DialogResult.OK
-        ' Tells FormClosing that validation already passed, so no save prompt is shown.
+        writerow()
+        ' Tells FormClosing that validation already passed, so no save prompt is shown. Set first:
+        ' Mono closes the dialog as soon as DialogResult is set.
         okclick = True
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
@@ -322,5 +325,17 @@ Public Class billitem
         newitmcanceled = True
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Writes into the edited row what Mono's bindings do not carry back: the currency amount, which
+    ''' they fail to parse, and the values set in code on labels and hidden controls.
+    ''' </summary>
+    Private Sub writerow()
+        Dim row As DataRowView = CType(Form1.BillsBindingSource.Current, DataRowView)
+        row("Amount") = CDec(txbillamount.Text)
+        row("Monthly Amount") = CDec(lbmonthly.Text)
+        row("advancedpattern") = lbadvancedpattern.Text
+        row("last_updated") = dttoday.Value
     End Sub
 End Class

@@ -149,6 +149,7 @@ Public Class incomeitem
                         If res = Windows.Forms.DialogResult.Yes Then
                             ' Setting dttoday updates last_updated through its binding.
                             dttoday.Value = Now
+                            writerow()
                         Else
                             resetvalues()
                             If newitm = True Then
@@ -317,10 +318,12 @@ Public Class incomeitem
 
         If checkforerrors() = False Then
             dttoday.Value = Now
+            writerow()
 
-            Me.DialogResult = Windows.Forms.DialogResult.OK
-            ' okclick lets FormClosing skip a second validation and the save prompt.
+            ' okclick lets FormClosing skip a second validation and the save prompt. Set first:
+            ' Mono closes the dialog as soon as DialogResult is set.
             okclick = True
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         End If
     End Sub
@@ -345,5 +348,15 @@ Public Class incomeitem
 
     End Sub
 
-
+    ''' <summary>
+    ''' Writes into the edited row what Mono's bindings do not carry back: the currency amount, which
+    ''' they fail to parse, and the values set in code on labels and hidden controls.
+    ''' </summary>
+    Private Sub writerow()
+        Dim row As DataRowView = CType(Form1.IncomeBindingSource.Current, DataRowView)
+        row("Amount") = CDec(txincomeamount.Text)
+        row("Monthly Amount") = CDec(lbmonthly.Text)
+        row("advancedpattern") = lbadvancedpattern.Text
+        row("last_updated") = dttoday.Value
+    End Sub
 End Class

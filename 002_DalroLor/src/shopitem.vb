@@ -106,6 +106,7 @@ Public Class shopitem
                         Dim result As DialogResult = MessageBox.Show("Would you like to save the changes", "Save Changes", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                         If result = System.Windows.Forms.DialogResult.Yes Then
                             dttoday.Value = Now
+                            writerow()
                         Else
                             ' Declining restores the snapshot. A new item also reports Cancel.
                             resetvalues()
@@ -205,6 +206,7 @@ Public Class shopitem
         If checkforerrors() = False Then
             okclick = True
             dttoday.Value = Now
+            writerow()
             DialogResult = System.Windows.Forms.DialogResult.OK
 
             Me.Close()
@@ -221,5 +223,16 @@ Public Class shopitem
 
     Private Sub cboshopcategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboshopcategory.SelectedIndexChanged
 
+    End Sub
+
+    ''' <summary>
+    ''' Writes into the edited row what Mono's bindings do not carry back: the currency amount, which
+    ''' they fail to parse, and the values set in code on labels and hidden controls.
+    ''' </summary>
+    Private Sub writerow()
+        Dim row As DataRowView = CType(Form1.ShoppingBindingSource.Current, DataRowView)
+        row("Price") = CDec(txshopprice.Text)
+        row("TotalCost") = CDec(TotalCostTextBox.Text)
+        row("last_updated") = dttoday.Value
     End Sub
 End Class
