@@ -14,6 +14,13 @@ Public Class Dialogs
     ''' <summary>Title and text of every modal dialog seen, in order.</summary>
     Public ReadOnly Shown As New List(Of String)
 
+    ''' <summary>Exceptions that reached the message loop (Mono would otherwise end the program).</summary>
+    Public Shared ReadOnly Errors As New List(Of Exception)
+
+    Shared Sub New()
+        AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
+    End Sub
+
     Public Sub New(ParamArray replies() As Action(Of Form))
         For Each f As Form In Application.OpenForms
             seen.Add(f)
@@ -80,6 +87,11 @@ Public Class Dialogs
         Next
         Return Nothing
     End Function
+
+    ''' <summary>Clicks a control that has no PerformClick (a picture or a label).</summary>
+    Public Shared Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
 
     ''' <summary>Types into a field as a user does: focus first, so the field left behind is validated.</summary>
     Public Shared Sub Type(ByVal field As Control, ByVal text As String)

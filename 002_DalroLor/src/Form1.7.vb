@@ -543,6 +543,8 @@ Partial Public Class Form1
             ' The new row's index is captured before saving and refreshing, then reselected
             ' afterwards. Mono's grid does not select the added row, so it is read from the binding source.
             Dim selectedrow As Integer = IncomeBindingSource.Position
+            ' Mono's grid keeps a stray unbound row after AddNew and EndEdit until its rows are rebuilt.
+            IncomeBindingSource.ResetBindings(False)
             savechanges()
             editmode = False
             updateincomedata()
@@ -555,7 +557,7 @@ Partial Public Class Form1
         End If
         ' This is reset on both the OK and cancel paths.
         loader.newitm = False
-        incomeitem.removebindings()
+        incomeform.removebindings()
     End Sub
     '-----------------------------------------------------
     Public Sub menupress(sender As Object, e As EventArgs)

@@ -569,6 +569,8 @@ Partial Public Class Form1
             ' does not select the added row, so it is read from the binding source.
             rowindex = BillsBindingSource.Position
             BillsBindingSource.EndEdit()
+            ' Mono's grid keeps a stray unbound row after AddNew and EndEdit until its rows are rebuilt.
+            BillsBindingSource.ResetBindings(False)
             savechanges()
             editmode = False
 
@@ -579,7 +581,7 @@ Partial Public Class Form1
         Else
             drv.Delete()
         End If
-        billitem.removebindings()
+        expnew.removebindings()
         loader.newitm = False
     End Sub
     Sub loadsettings()
@@ -642,7 +644,7 @@ Partial Public Class Form1
                 loadcombos()
             End If
             ' Bindings are removed whether or not the dialog was confirmed.
-            billitem.removebindings()
+            bid.removebindings()
         End If
 
     End Sub
@@ -665,7 +667,7 @@ Partial Public Class Form1
 
                 loadcombos()
             End If
-            incomeitem.removebindings()
+            bid.removebindings()
         End If
     End Sub
     Sub shopediton()
@@ -680,7 +682,7 @@ Partial Public Class Form1
                 updateshoppingdata()
 
             End If
-            shopitem.removebindings()
+            bid.removebindings()
 
 
         End If

@@ -217,6 +217,8 @@ Partial Public Class Form1
         newDRV("last_updated") = Now
         If (newForm.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
             ShoppingBindingSource.EndEdit()
+            ' Mono's grid keeps a stray unbound row after AddNew and EndEdit until its rows are rebuilt.
+            ShoppingBindingSource.ResetBindings(False)
             savechanges()
             editmode = False
             updateshoppingdata()
@@ -224,7 +226,7 @@ Partial Public Class Form1
         Else
             newDRV.Delete()
         End If
-        shopitem.removebindings()
+        newForm.removebindings()
         loader.newitm = False
     End Sub
 

@@ -1,0 +1,220 @@
+Imports System.IO
+Imports Microsoft.Win32
+Imports DalroLor
+
+''' <summary>The start, the overview and the expense, income and shopping lists, unregistered.</summary>
+Public Class MoneyTests
+    Implements IDisposable
+
+    Public Sub New()
+        Program.Reset()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Program.Quit()
+    End Sub
+
+    Public Shared Function Expense(ByVal name As String, ByVal amount As String, ByVal account As String, ByVal frequency As String) As Action(Of Form)
+        Return Sub(x)
+                   Dim b = CType(x, billitem)
+                   Dialogs.Type(b.txbillname, name)
+                   Dialogs.Type(b.txbillamount, amount)
+                   Dialogs.Type(b.cbbillaccount, account)
+                   Dialogs.Type(b.cbbillmethod, "Cheque")
+                   Dialogs.Type(b.cbbillcategory, "Rent")
+                   b.cbbillfrequency.Focus()
+                   b.cbbillfrequency.SelectedItem = frequency
+                   b.Button1.Focus()
+                   b.Button1.PerformClick()
+               End Sub
+    End Function
+
+    Public Shared Function Income(ByVal name As String, ByVal amount As String, ByVal account As String, ByVal frequency As String) As Action(Of Form)
+        Return Sub(x)
+                   Dim b = CType(x, incomeitem)
+                   Dialogs.Type(b.txincomename, name)
+                   Dialogs.Type(b.txincomeamount, amount)
+                   Dialogs.Type(b.cbincomeaccount, account)
+                   Dialogs.Type(b.cbincomemethod, "Transfer")
+                   Dialogs.Type(b.cbincomecategory, "Salary/Wages")
+                   b.cbincomefrequency.Focus()
+                   b.cbincomefrequency.SelectedItem = frequency
+                   b.Button1.Focus()
+                   b.Button1.PerformClick()
+               End Sub
+    End Function
+
+    Public Shared Function Shopping(ByVal item As String, ByVal price As String, ByVal quantity As Integer) As Action(Of Form)
+        Return Sub(x)
+                   Dim b = CType(x, shopitem)
+                   Dialogs.Type(b.txshopitmname, item)
+                   Dialogs.Type(b.txshopprice, price)
+                   b.txshquantity.Focus()
+                   b.txshquantity.Value = quantity
+                   Dialogs.Type(b.cbostorename, "Market")
+                   Dialogs.Type(b.cboshopcategory, "Groceries")
+                   Dialogs.Type(b.cbshitemfor, "N/A")
+                   b.Button1.Focus()
+                   b.Button1.PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Sub Add(ByVal button As ToolStripItem, ParamArray items() As Action(Of Form))
+        For Each item In items
+            Using d As New Dialogs(item)
+                button.PerformClick()
+                Dialogs.Pump(100)
+                Assert.DoesNotContain(d.Shown, Function(s) s.StartsWith("error"))
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub StartsOnTheOverview()
+        Dim f = Program.Start()
+        Assert.Equal("Overview", f.lbshowing.Text)
+        Assert.True(f.pnoverview.Visible)
+        Assert.Equal("Unregistered Version", f.tsregistered.Text)
+    End Sub
+
+    <Fact>
+    Public Sub NewExpenseIsSavedToTheProfile()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        Dim row = Assert.Single(f.Ds.Bills.Rows.Cast(Of DataRow)())
+        Assert.Equal(500D, CDec(row("Amount")))
+        Assert.Equal(500D, CDec(row("Monthly Amount")))
+        Assert.Equal("1:2:True", row("advancedpattern"))
+        Assert.Contains("<Name>Rent</Name>", File.ReadAllText(loader.profiletoload))
+        Assert.Equal("Expenses", f.lbshowing.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EditExpenseKeepsTheChange()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        Using d As New Dialogs(Sub(x)
+                                   Dim b = CType(x, billitem)
+                                   Dialogs.Type(b.txbillamount, "650")
+                                   b.Button1.Focus()
+                                   b.Button1.PerformClick()
+                               End Sub)
+            f.dgbills.Rows(0).Selected = True
+            f.btnedit.PerformClick()
+        End Using
+        Assert.Equal(650D, CDec(f.Ds.Bills.Rows(0)("Amount")))
+        Assert.Contains("<Amount>650.00</Amount>", File.ReadAllText(loader.profiletoload))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteExpenseAsksWhenTheSettingSaysSo()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"), Expense("Gas", "40", "Bank", "Weekly"))
+        Using d As New Dialogs(Dialogs.Press("No"), Dialogs.Press("Yes"))
+            f.dgbills.Rows(0).Selected = True
+            f.btndelete.PerformClick()
+            Assert.Equal(2, f.Ds.Bills.Rows.Count)
+            f.btndelete.PerformClick()
+            Assert.Contains("Are you sure you want to delete the expense", d.Shown(0))
+        End Using
+        Assert.Equal(1, f.Ds.Bills.Rows.Count)
+        Assert.Equal(1, f.Ds.Tables("delexpense").Rows.Count)
+        loader.defaultexpensedelete = False
+        Using d As New Dialogs()
+            f.dgbills.Rows(0).Selected = True
+            f.btndelete.PerformClick()
+            Assert.Empty(d.Shown)
+        End Using
+        Assert.Equal(0, f.Ds.Bills.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub FourthItemAsksToRegister()
+        Dim f = Program.Start()
+        Add(f.tsnewincome, Income("Pay", "2000", "Bank", "Monthly"), Income("Tips", "50", "Cash", "Weekly"), Income("Rent in", "300", "Bank", "Monthly"))
+        Using d As New Dialogs(Dialogs.Press("No"))
+            f.tsnewincome.PerformClick()
+            Assert.Contains("Only 3 items can be added to each section", Assert.Single(d.Shown))
+        End Using
+        Assert.Equal(3, f.Ds.Income.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub NewIncomeIsSavedAndCanBeDeleted()
+        Dim f = Program.Start()
+        Add(f.tsnewincome, Income("Pay", "2000", "Bank", "Monthly"))
+        Assert.Equal(2000D, CDec(f.Ds.Income.Rows(0)("Monthly Amount")))
+        Using d As New Dialogs(Dialogs.Press("Yes"))
+            f.dgincome.Rows(0).Selected = True
+            f.btndelete.PerformClick()
+        End Using
+        Assert.Equal(0, f.Ds.Income.Rows.Count)
+        Assert.DoesNotContain("<Name>Pay</Name>", File.ReadAllText(loader.profiletoload))
+    End Sub
+
+    <Fact>
+    Public Sub ShoppingTotalsCountWhatIsStillToBuy()
+        Dim f = Program.Start()
+        Add(f.tsnewshopitm, Shopping("Milk", "2", 3), Shopping("Bread", "1.5", 1))
+        Assert.Equal(6D, CDec(f.Ds.Shopping.Rows.Cast(Of DataRow)().First(Function(r) r("Item") = "Milk")("TotalCost")))
+        Assert.Contains("Total Items: 4", f.sb1.Text)
+        Dim milk = f.dgshopping.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells("shopitm").Value = "Milk")
+        milk.Cells("shopbought").Value = True
+        f.ShoppingBindingSource.EndEdit()
+        f.updateshoppingdata()
+        Assert.Contains("Total Items: 1", f.sb1.Text)
+        Using d As New Dialogs(Dialogs.Press("Yes"))
+            f.DeleteAllCheckedItemsToolStripMenuItem.PerformClick()
+            Assert.Contains("delete all 1 checked items", d.Shown(0))
+        End Using
+        Assert.Equal("Bread", Assert.Single(f.Ds.Shopping.Rows.Cast(Of DataRow)())("Item"))
+    End Sub
+
+    <Fact>
+    Public Sub OverviewTotalsFollowPeriodAndAccount()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        Add(f.tsnewincome, Income("Pay", "2000", "Bank", "Monthly"), Income("Tips", "10", "Cash", "Daily"))
+        Dialogs.Click(f.overviewlink)
+        Dim month = CDec(f.lbincomeamount.Text)
+        Assert.True(month >= 2000D + 10D * 20)
+        Assert.Equal(500D, CDec(f.lbexpenseamount.Text))
+        Assert.Equal(month - 500D, CDec(f.lbleftover.Text))
+        f.rbyear.Checked = True
+        Assert.Equal(500D, CDec(f.lbexpenseamount.Text))
+        f.rbweek.Checked = True
+        Assert.True(CDec(f.lbincomeamount.Text) >= 10D)
+        f.rbmonth.Checked = True
+        f.ComboBox1.SelectedItem = "Cash"
+        Assert.Equal(0D, CDec(f.lbexpenseamount.Text))
+        Assert.Equal(month - 2000D, CDec(f.lbincomeamount.Text))
+        Dialogs.Click(f.pbexpenses)
+        Assert.Equal("Expenses", f.lbshowing.Text)
+        Assert.Equal("Account = 'Cash'", f.BillsBindingSource.Filter)
+    End Sub
+
+    <Fact>
+    Public Sub FilterByAColumnAndOff()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"), Expense("Gas", "40", "Card", "Weekly"))
+        f.btnfilter.Checked = True
+        f.cbfiltertype.SelectedItem = "Account"
+        f.cbofilterstring.SelectedItem = "Card"
+        Assert.Equal("Account = 'Card'", f.BillsBindingSource.Filter)
+        Assert.Equal(1, f.BillsBindingSource.Count)
+        f.btnfilteroff.PerformClick()
+        Assert.Equal(2, f.BillsBindingSource.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ItemsAreReadBackOnTheNextStart()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        Add(f.tsnewshopitm, Shopping("Milk", "2", 3))
+        Program.Quit()
+        f = Program.Start()
+        Assert.Equal("Rent", f.Ds.Bills.Rows(0)("Name"))
+        Assert.Equal(6D, CDec(f.Ds.Shopping.Rows(0)("TotalCost")))
+        Assert.Equal(Path.Combine(Program.Folder, "Data", "Data.ppb"), Path.GetFullPath(loader.profiletoload))
+    End Sub
+End Class
