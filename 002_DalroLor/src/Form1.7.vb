@@ -537,6 +537,8 @@ Partial Public Class Form1
         newrow("Start Date") = Today
         newrow("End Date") = Today
         newrow("last_updated") = Now
+        ' Mono's binding source does not always move to the row it adds, which the dialog edits.
+        IncomeBindingSource.Position = IncomeBindingSource.IndexOf(newrow)
 
         If incomeform.ShowDialog = DialogResult.OK Then
             IncomeBindingSource.EndEdit()

@@ -564,6 +564,8 @@ Partial Public Class Form1
         drv("Start Date") = Today
         drv("End Date") = Today
         drv("last_updated") = Now
+        ' Mono's binding source does not always move to the row it adds, which the dialog edits.
+        BillsBindingSource.Position = BillsBindingSource.IndexOf(drv)
         If expnew.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The new row's index is taken before the refresh and reselected afterwards. Mono's grid
             ' does not select the added row, so it is read from the binding source.

@@ -215,6 +215,8 @@ Partial Public Class Form1
         newDRV = ShoppingBindingSource.AddNew
         ' The dialog's date picker can't show an empty date under Mono.
         newDRV("last_updated") = Now
+        ' Mono's binding source does not always move to the row it adds, which the dialog edits.
+        ShoppingBindingSource.Position = ShoppingBindingSource.IndexOf(newDRV)
         If (newForm.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
             ShoppingBindingSource.EndEdit()
             ' Mono's grid keeps a stray unbound row after AddNew and EndEdit until its rows are rebuilt.

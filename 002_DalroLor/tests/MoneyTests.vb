@@ -61,10 +61,11 @@ Public Class MoneyTests
 
     Private Shared Sub Add(ByVal button As ToolStripItem, ParamArray items() As Action(Of Form))
         For Each item In items
+            Dialogs.Errors.Clear()
             Using d As New Dialogs(item)
                 button.PerformClick()
                 Dialogs.Pump(100)
-                Assert.DoesNotContain(d.Shown, Function(s) s.StartsWith("error"))
+                Assert.Equal("", String.Join(vbLf, d.Shown.Skip(1).Concat(Dialogs.Errors.Select(Function(e) e.ToString()))))
             End Using
         Next
     End Sub
