@@ -139,7 +139,8 @@ Public Class shopitem
         cbshitemfor.DataBindings.Add(New Binding("Text", Form1.ShoppingBindingSource, "ItemFor", True))
         lbshopid.DataBindings.Add(New Binding("Text", Form1.ShoppingBindingSource, "ID", True))
         TotalCostTextBox.DataBindings.Add(New Binding("Text", Form1.ShoppingBindingSource, "TotalCost", True))
-        chbought.DataBindings.Add(New Binding("CheckState", Form1.ShoppingBindingSource, "Bought", True))
+        ' Bound to Checked: Mono can't turn the Boolean column into a CheckState.
+        chbought.DataBindings.Add(New Binding("Checked", Form1.ShoppingBindingSource, "Bought", True))
         dttoday.DataBindings.Add(New Binding("Value", Form1.ShoppingBindingSource, "last_updated", True))
         ' Taken after binding so the snapshot holds the bound record's values.
         getvalues()

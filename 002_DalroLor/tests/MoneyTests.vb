@@ -177,18 +177,19 @@ Public Class MoneyTests
         Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
         Add(f.tsnewincome, Income("Pay", "2000", "Bank", "Monthly"), Income("Tips", "10", "Cash", "Daily"))
         Dialogs.Click(f.overviewlink)
-        Dim month = CDec(f.lbincomeamount.Text)
-        Assert.True(month >= 2000D + 10D * 20)
+        ' Daily tips on working days from today to the month's end; the monthly items fall due today.
+        Dim tips = 10D * Enumerable.Range(Today.Day, Date.DaysInMonth(Today.Year, Today.Month) - Today.Day + 1).Count(Function(d) New Date(Today.Year, Today.Month, d).DayOfWeek Mod 6 <> 0)
+        Assert.Equal(2000D + tips, CDec(f.lbincomeamount.Text))
         Assert.Equal(500D, CDec(f.lbexpenseamount.Text))
-        Assert.Equal(month - 500D, CDec(f.lbleftover.Text))
+        Assert.Equal(1500D + tips, CDec(f.lbleftover.Text))
         f.rbyear.Checked = True
         Assert.Equal(500D, CDec(f.lbexpenseamount.Text))
         f.rbweek.Checked = True
-        Assert.True(CDec(f.lbincomeamount.Text) >= 10D)
+        Assert.InRange(CDec(f.lbincomeamount.Text), 2000D, 2050D)
         f.rbmonth.Checked = True
         f.ComboBox1.SelectedItem = "Cash"
         Assert.Equal(0D, CDec(f.lbexpenseamount.Text))
-        Assert.Equal(month - 2000D, CDec(f.lbincomeamount.Text))
+        Assert.Equal(tips, CDec(f.lbincomeamount.Text))
         Dialogs.Click(f.pbexpenses)
         Assert.Equal("Expenses", f.lbshowing.Text)
         Assert.Equal("Account = 'Cash'", f.BillsBindingSource.Filter)
