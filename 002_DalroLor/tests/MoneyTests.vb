@@ -219,4 +219,85 @@ Public Class MoneyTests
         Assert.Equal(6D, CDec(f.Ds.Shopping.Rows(0)("TotalCost")))
         Assert.Equal(Path.Combine(Program.Folder, "Data", "Data.ppb"), Path.GetFullPath(loader.profiletoload))
     End Sub
+    <Fact>
+    Public Sub AdvancedFrequencyAsksForTheRepeatPattern()
+        Dim f = Program.Start()
+        Using d As New Dialogs(Sub(x)
+                                   Dim b = CType(x, billitem)
+                                   Dialogs.Type(b.txbillamount, "100")
+                                   b.cbbillfrequency.Focus()
+                                   b.cbbillfrequency.SelectedItem = "Advanced"
+                                   Expense("Insurance", "100", "Bank", "Advanced")(x)
+                               End Sub,
+                               Sub(p)
+                                   Dim dp = CType(p, dlgpattern)
+                                   dp.NumericUpDown1.Value = 2
+                                   dp.RadioButton3.Checked = True
+                                   dp.chworkdaysonly.Checked = False
+                                   dp.OK_Button.PerformClick()
+                               End Sub)
+            f.tsnewexpense.PerformClick()
+            Assert.StartsWith("Re-occurance", d.Shown(1))
+        End Using
+        Dim row = f.Ds.Bills.Rows(0)
+        Assert.Equal("2:2:False", row("advancedpattern"))
+        Assert.Equal(50D, CDec(row("Monthly Amount")))
+    End Sub
+
+    <Fact>
+    Public Sub ColumnChoiceIsKeptAcrossARestart()
+        Dim f = Program.Start()
+        f.showexpenses(False, "")
+        f.AmountToolStripMenuItem.PerformClick()
+        Assert.False(f.billsamount.Visible)
+        Program.Quit()
+        f = Program.Start()
+        Assert.False(f.billsamount.Visible)
+        Assert.False(f.AmountToolStripMenuItem.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub UnregisteredCopyShowsAndCountsThreeRows()
+        Dim data As New ds()
+        For i = 1 To 5
+            data.Bills.Rows.Add("Bill " & i, 100D, "Bank", "Cheque", "Monthly", "Rent", Today, Today, 100D, "", Now, "1:2:False")
+        Next
+        Directory.CreateDirectory(Path.Combine(Program.Folder, "Data"))
+        data.WriteXml(Path.Combine(Program.Folder, "Data", "Data.ppb"))
+        Dim f = Program.Start()
+        Assert.Equal(5, f.dgbills.Rows.Count)
+        Assert.Equal(3, f.dgbills.Rows.Cast(Of DataGridViewRow)().Count(Function(r) r.Visible))
+        Assert.Equal(300D, CDec(f.lbexpenseamount.Text))
+    End Sub
+
+    <Fact>
+    Public Sub GetdayCountsEachRepeatTypeInThePeriod()
+        Dim data As New ds()
+        Dim start As New Date(2025, 1, 6)
+        data.Bills.Rows.Add("Weekly", 10D, "Bank", "Cheque", "Weekly", "Rent", start, start, 0D, "", Now, "1:1:False")
+        data.Bills.Rows.Add("Yearly", 100D, "Bank", "Cheque", "Yearly", "Rent", start, start, 0D, "", Now, "1:3:False")
+        data.Income.Rows.Add("Every 3 days", 1D, "Bank", "Cash", "Advanced", "Other", start, start, 0D, "", Now, "3:0:False")
+        Directory.CreateDirectory(Path.Combine(Program.Folder, "Data"))
+        data.WriteXml(Path.Combine(Program.Folder, "Data", "Data.ppb"))
+        Dim f = Program.Start()
+        Dim year = f.getday(New Date(2025, 6, 15), Form1.lnth.year)
+        Assert.Equal(10D * 52 + 100D, CDec(year(0)))
+        Assert.Equal(120D, CDec(year(1)))
+        Dim month = f.getday(New Date(2025, 1, 20), Form1.lnth.month)
+        Assert.Equal(40D + 100D, CDec(month(0)))
+        Assert.Equal(9D, CDec(month(1)))
+        Dim day = f.getday(New Date(2025, 1, 13), Form1.lnth.day)
+        Assert.Equal(10D, CDec(day(0)))
+        Assert.Equal(0D, CDec(day(1)))
+    End Sub
+
+    <Fact>
+    Public Sub RepeatPatternStringIsNumberTypeAndWorkdays()
+        loader.rp = New repeatpattern()
+        Assert.Equal("1:1:False", loader.setpatternstring())
+        loader.rp = New repeatpattern() With {.repeatnumber = 3, .repeatingtype = repeatpattern.repeattype.years, .repeatworkdaysonly = True}
+        Assert.Equal("3:3:True", loader.setpatternstring())
+        loader.rp = Nothing
+        Assert.Null(loader.setpatternstring())
+    End Sub
 End Class
