@@ -728,7 +728,6 @@ Partial Public Class Form1
         Me.DataColumn2.ColumnMapping = System.Data.MappingType.Element
         Me.DataColumn2.ColumnName = "Itemname"
         Me.DataColumn2.DataType = GetType(String)
-        Me.DataColumn2.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.DataColumn2.Expression = ""
         Me.DataColumn2.Prefix = ""
         '
@@ -737,7 +736,6 @@ Partial Public Class Form1
         Me.DataColumn3.ColumnMapping = System.Data.MappingType.Element
         Me.DataColumn3.ColumnName = "Amount"
         Me.DataColumn3.DataType = GetType(Decimal)
-        Me.DataColumn3.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.DataColumn3.Expression = ""
         Me.DataColumn3.Prefix = ""
         '
@@ -746,7 +744,6 @@ Partial Public Class Form1
         Me.DataColumn4.ColumnMapping = System.Data.MappingType.Element
         Me.DataColumn4.ColumnName = "Isincome"
         Me.DataColumn4.DataType = GetType(Boolean)
-        Me.DataColumn4.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.DataColumn4.Expression = ""
         Me.DataColumn4.Prefix = ""
         '
@@ -756,7 +753,6 @@ Partial Public Class Form1
         Me.DataColumn5.ColumnMapping = System.Data.MappingType.Element
         Me.DataColumn5.ColumnName = "Account"
         Me.DataColumn5.DataType = GetType(String)
-        Me.DataColumn5.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.DataColumn5.Expression = ""
         Me.DataColumn5.Prefix = ""
         '
@@ -765,7 +761,6 @@ Partial Public Class Form1
         Me.DataColumn7.ColumnMapping = System.Data.MappingType.Element
         Me.DataColumn7.ColumnName = "itmid"
         Me.DataColumn7.DataType = GetType(Long)
-        Me.DataColumn7.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.DataColumn7.Expression = ""
         Me.DataColumn7.Prefix = ""
         '
@@ -790,7 +785,6 @@ Partial Public Class Form1
         Me.Itemname.ColumnMapping = System.Data.MappingType.Element
         Me.Itemname.ColumnName = "Itemname"
         Me.Itemname.DataType = GetType(String)
-        Me.Itemname.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.Itemname.Expression = ""
         Me.Itemname.Prefix = ""
         '
@@ -799,7 +793,6 @@ Partial Public Class Form1
         Me.DataColumn8.ColumnMapping = System.Data.MappingType.Element
         Me.DataColumn8.ColumnName = "Amount"
         Me.DataColumn8.DataType = GetType(Decimal)
-        Me.DataColumn8.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.DataColumn8.Expression = ""
         Me.DataColumn8.Prefix = ""
         '
@@ -808,7 +801,6 @@ Partial Public Class Form1
         Me.DataColumn6.ColumnMapping = System.Data.MappingType.Element
         Me.DataColumn6.ColumnName = "Isincome"
         Me.DataColumn6.DataType = GetType(Boolean)
-        Me.DataColumn6.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.DataColumn6.Expression = ""
         Me.DataColumn6.Prefix = ""
         '
@@ -817,7 +809,6 @@ Partial Public Class Form1
         Me.DataColumn9.ColumnMapping = System.Data.MappingType.Element
         Me.DataColumn9.ColumnName = "Account"
         Me.DataColumn9.DataType = GetType(String)
-        Me.DataColumn9.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.DataColumn9.Expression = ""
         Me.DataColumn9.Prefix = ""
         '
@@ -826,7 +817,6 @@ Partial Public Class Form1
         Me.DataColumn10.ColumnMapping = System.Data.MappingType.Element
         Me.DataColumn10.ColumnName = "itmid"
         Me.DataColumn10.DataType = GetType(Long)
-        Me.DataColumn10.DateTimeMode = System.Data.DataSetDateTime.Unspecified
         Me.DataColumn10.Expression = ""
         Me.DataColumn10.Prefix = ""
         '

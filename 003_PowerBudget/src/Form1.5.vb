@@ -151,7 +151,7 @@ Partial Public Class Form1
                 ' This commits the dialog's values to the row before the bindings are removed, so
                 ' the list and the saved file see the edit.
                 BillsBindingSource.EndEdit()
-                newexpense.removebindings()
+                frmnewexpense.removebindings()
                 Dim bill As ListViewItem = lvincbils.FocusedItem 'Changing the selected items display
                 Dim view As DataRowView = BillsBindingSource.Current
                 bill.SubItems(0).Text = ""
@@ -180,7 +180,7 @@ Partial Public Class Form1
             Else
                 Cursor.Current = Cursors.Default
                 Cursor.Hide()
-                newexpense.removebindings()
+                frmnewexpense.removebindings()
             End If
         End If
     End Sub
@@ -196,7 +196,7 @@ Partial Public Class Form1
                 Cursor.Current = Cursors.WaitCursor
                 Cursor.Show()
                 IncomeBindingSource.EndEdit()
-                newincome.removebindings()
+                frmnewincome.removebindings()
                 Dim income As ListViewItem = lvincbils.FocusedItem 'Changing the selected items display
                 Dim view As DataRowView = IncomeBindingSource.Current
                 income.SubItems(0).Text = ""
@@ -223,7 +223,7 @@ Partial Public Class Form1
             Else
                 Cursor.Current = Cursors.Default
                 Cursor.Hide()
-                newincome.removebindings()
+                frmnewincome.removebindings()
             End If
         End If
     End Sub
@@ -240,7 +240,7 @@ Partial Public Class Form1
                 Cursor.Current = Cursors.WaitCursor
                 Cursor.Show()
                 ShoppingBindingSource.EndEdit()
-                newshopping.removebindings()
+                frmnewshopping.removebindings()
                 Dim shopping As ListViewItem = lvdisplay.FocusedItem 'Creates a refence to the selected item
                 Dim bill As DataRowView = ShoppingBindingSource.Current
                 shopping.SubItems(0).Text = "" 'Sets the string to" " we do this because the first sub item is a check mark, if you try and change this item any other way than changing its index with the actual listview item it does not work, just wont change on the screen.
@@ -268,7 +268,7 @@ Partial Public Class Form1
             Else
                 Cursor.Current = Cursors.Default
                 Cursor.Hide()
-                newshopping.removebindings()
+                frmnewshopping.removebindings()
             End If
         End If
     End Sub
@@ -483,6 +483,12 @@ Partial Public Class Form1
         ' The new row is created before the dialog opens, so the dialog edits that row through the
         ' binding source.
         frmAddView = CType(BillsBindingSource.AddNew, DataRowView)
+        ' The dialog's date pickers can't show an empty date under Mono.
+        frmAddView("Start Date") = Today
+        frmAddView("End Date") = Today
+        frmAddView("last_updated") = Now
+        ' Mono's binding source does not always move to the row it adds, which the dialog edits.
+        BillsBindingSource.Position = BillsBindingSource.IndexOf(frmAddView)
         If frmAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.Refresh()
             BillsBindingSource.EndEdit()
@@ -495,7 +501,7 @@ Partial Public Class Form1
             frmAddView.Delete()
         End If
         ' The bindings are removed whether the dialog was accepted or cancelled.
-        newexpense.removebindings()
+        frmAdd.removebindings()
         newitm = False
         loadbillcombos()
         Cursor.Current = Cursors.Default
@@ -518,6 +524,8 @@ Partial Public Class Form1
         frmAdd = New newincome
         Dim frmAddView As DataRowView
         frmAddView = CType(IncomeBindingSource.AddNew, DataRowView)
+        ' Mono's binding source does not always move to the row it adds, which the dialog edits.
+        IncomeBindingSource.Position = IncomeBindingSource.IndexOf(frmAddView)
         If frmAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.Refresh()
             IncomeBindingSource.EndEdit()
@@ -527,7 +535,7 @@ Partial Public Class Form1
         Else
             frmAddView.Delete()
         End If
-        newincome.removebindings()
+        frmAdd.removebindings()
         newitm = False
         loadincomecombos()
         Cursor.Current = Cursors.Default
@@ -550,6 +558,8 @@ Partial Public Class Form1
         frmAdd = New newshopping
         Dim frmAddView As DataRowView
         frmAddView = CType(ShoppingBindingSource.AddNew, DataRowView)
+        ' Mono's binding source does not always move to the row it adds, which the dialog edits.
+        ShoppingBindingSource.Position = ShoppingBindingSource.IndexOf(frmAddView)
         If frmAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.Refresh()
             ShoppingBindingSource.EndEdit()
@@ -559,7 +569,7 @@ Partial Public Class Form1
         Else
             frmAddView.Delete()
         End If
-        newshopping.removebindings()
+        frmAdd.removebindings()
         newitm = False
         loadshoppingbombos()
         Cursor.Current = Cursors.Default

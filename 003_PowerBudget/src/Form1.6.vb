@@ -579,6 +579,50 @@ Partial Public Class Form1
 
     End Function
     ''' <summary>
+    ''' Returns the expense total at index 0 and the income total at index 1 for the day, week, month
+    ''' or year holding dt: each item's amount times the number of its due dates in that period, from
+    ''' getmonthpaydates. Like the calendar, an unregistered copy counts the first three rows only.
+    ''' </summary>
+    Public Function getday(ByVal dt As Date, ByVal period As lnth) As ArrayList
+        Dim first As Date = dt.Date
+        Dim last As Date = dt.Date
+        Select Case period
+            Case lnth.week
+                first = dt.Date.AddDays(-((7 + dt.DayOfWeek - Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek) Mod 7))
+                last = first.AddDays(6)
+            Case lnth.month
+                first = New Date(dt.Year, dt.Month, 1)
+                last = first.AddMonths(1).AddDays(-1)
+            Case lnth.year
+                first = New Date(dt.Year, 1, 1)
+                last = New Date(dt.Year, 12, 31)
+        End Select
+        Dim totals As New ArrayList
+        totals.Add(getperiodtotal(False, Ds.Tables("Bills"), first, last))
+        totals.Add(getperiodtotal(True, Ds.Tables("Income"), first, last))
+        Return totals
+    End Function
+
+    Private Function getperiodtotal(ByVal income As Boolean, ByVal table As DataTable, ByVal first As Date, ByVal last As Date) As Decimal
+        Dim total As Decimal = 0
+        For i As Integer = 0 To table.Rows.Count - 1
+            If mainload.registered = False AndAlso i = 3 Then Exit For
+            Dim row As DataRow = table.Rows(i)
+            Dim monthdate As New Date(first.Year, first.Month, 1)
+            Do While monthdate <= last
+                Dim dates As ArrayList = getmonthpaydates(income, row("ID"), monthdate)
+                If dates IsNot Nothing Then
+                    For Each d As Date In dates
+                        If d.Date >= first AndAlso d.Date <= last Then total += CDec(row("Amount"))
+                    Next
+                End If
+                monthdate = monthdate.AddMonths(1)
+            Loop
+        Next
+        Return total
+    End Function
+
+    ''' <summary>
     ''' getday returns expenses at index 0 and income at index 1. Going through FormatCurrency
     ''' rounds each to the currency's decimals, so 12.3456 is stored as 12.35 where two decimals are
     ''' used.

@@ -53,7 +53,7 @@ Partial Public Class Form1
         Dim fi_nx As String = fi.Name 'fi_nx no exetension
         fi_nx = fi_nx.Replace(fi.Extension, "")
 
-        Dim regkey As RegistryKey = Registry.LocalMachine.CreateSubKey("\Software\Minedex Power Budget")
+        Dim regkey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\Minedex Power Budget")
         regkey.SetValue("Path", GetAppPath)
         regkey.SetValue("lastSync", 0)
         ' The date is written only when it was set since the last save. It is reset afterwards so

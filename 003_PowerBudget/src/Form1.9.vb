@@ -10,6 +10,12 @@ Partial Public Class Form1
         overview
         calendar
     End Enum
+    Public Enum lnth
+        day
+        week
+        month
+        year
+    End Enum
     Public Enum showtype
         weekly
         monthly

@@ -137,30 +137,33 @@ Public Class frmSettings
         End If
     End Sub
 
+    ''' <summary>
+    ''' Writes each setting that differs from what is stored; a value never stored differs from any.
+    ''' </summary>
     Public Sub savesettings()
         Dim key As RegistryKey
         key = Registry.LocalMachine.CreateSubKey("Software\Minedex Power Budget")
-        If key.GetValue("DWD", defaultworkdaysonly) <> defaultworkdaysonly Then
+        If CStr(key.GetValue("DWD", "")) <> CStr(defaultworkdaysonly) Then
             key.SetValue("DWD", defaultworkdaysonly)
             settingchanged = True
         End If
-        If key.GetValue("DDELETE", defaultdelete) <> defaultdelete Then
+        If CStr(key.GetValue("DDELETE", "")) <> CStr(defaultdelete) Then
             key.SetValue("DDELETE", defaultdelete)
             settingchanged = True
         End If
-        If key.GetValue("SP", startprofile) <> startprofile Then
+        If CStr(key.GetValue("SP", "")) <> CStr(startprofile) Then
             key.SetValue("SP", startprofile)
             settingchanged = True
         End If
-        If key.GetValue("RN", registername) <> registername Then
+        If CStr(key.GetValue("RN", "")) <> CStr(registername) Then
             key.SetValue("RN", registername)
             settingchanged = True
         End If
-        If key.GetValue("RK", registerkey) <> registerkey Then
+        If CStr(key.GetValue("RK", "")) <> CStr(registerkey) Then
             key.SetValue("RK", registerkey)
             settingchanged = True
         End If
-        If key.GetValue("ADV", advancedview) <> advancedview Then
+        If CStr(key.GetValue("ADV", "")) <> CStr(advancedview) Then
             key.SetValue("ADV", advancedview)
             settingchanged = True
         End If

@@ -1,7 +1,9 @@
 Module mainload
     'Variables if settings options are changed
     Public settingchanged As Boolean = False
-    Public GetAppPath As String = GetAppcPath()
+    Public Function GetAppPath() As String
+        Return GetAppcPath()
+    End Function
     Public advancedview As Boolean = False
     Public startprofile As String = getappcpath() & "Data.ppb"
     Public profiletoload As String = startprofile
@@ -36,6 +38,10 @@ Module mainload
     Public registerkey As String = ""
     Public registered As Boolean = False
     Public showreg As Boolean = False
+
+    Public Sub Main()
+        Application.Run(Form1)
+    End Sub
 
     'SHDB_HIDE The Standard Done button set in the SHMENUBARINFO structure.
     Public Declare Function GetCapture Lib "coredll.dll" Alias "GetCapture" () As IntPtr
@@ -105,7 +111,7 @@ Module mainload
 
         Try
             ' Prepare the path
-            GetAppcPath = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase) & "\"
+            GetAppcPath = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location) & "\"
         Catch e As Exception
             GetAppcPath = Nothing
         End Try

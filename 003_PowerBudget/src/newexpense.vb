@@ -146,6 +146,7 @@ Public Class newexpense
                 If Not checkforerrors() Then
 
                     dttoday.Value = Now
+                    writerow()
                     Me.DialogResult = DialogResult.OK
                     Cursor.Current = Cursors.WaitCursor
                     Cursor.Show()
@@ -302,5 +303,16 @@ Public Class newexpense
 
     Private Sub pnnewexpense_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles pnnewexpense.GotFocus
 
+    End Sub
+    ''' <summary>
+    ''' Writes into the edited row what Mono's bindings do not carry back: the currency amount, which
+    ''' they fail to parse, and the values set in code on labels and the hidden date picker.
+    ''' </summary>
+    Private Sub writerow()
+        Dim row As DataRowView = CType(Form1.BillsBindingSource.Current, DataRowView)
+        row("Amount") = CDec(txbillamount.Text)
+        row("Monthly Amount") = CDec(lbmonthly.Text)
+        row("advancedpattern") = lbadvancedpattern.Text
+        row("last_updated") = dttoday.Value
     End Sub
 End Class
