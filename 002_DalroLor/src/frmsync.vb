@@ -15,8 +15,10 @@ Public Class frmsync
     ''' </summary>
     Dim strname As String = mfile.Name.Replace(mfile.Extension, "")
     Dim newprofiledata As New ds
-    Dim profiledata As New DataSet
-    Dim mobileprofiledata As New DataSet
+    ' Typed like the profiles, so a table with no rows on one side still exists, and the rows of
+    ' both sides line up column for column with newds.
+    Dim profiledata As New ds
+    Dim mobileprofiledata As New ds
     Dim newds As New ds
     Dim billsdeletelist As New ArrayList
     Dim incomedeletelist As New ArrayList
@@ -48,7 +50,7 @@ Public Class frmsync
     ''' side on the next sync.
     ''' </summary>
     Sub setmodifiedondevice()
-        Dim rk As CERegistryKey = CERegistry.LocalMachine.OpenSubKey("Software\DalroLor", True)
+        Dim rk As CERegistryKey = CERegistry.LocalMachine.OpenSubKey("Software\Minedex Power Budget", True)
         rk.SetValue("modified_" & strname, lastmodified.Text)
         rk.SetValue("lastSync_" & strname, Now.ToString)
         lblastsync.Text = Now.ToString
@@ -120,7 +122,7 @@ Public Class frmsync
         Try
 
 
-            Dim rk As CERegistryKey = CERegistry.LocalMachine.OpenSubKey("Software\DalroLor", True)
+            Dim rk As CERegistryKey = CERegistry.LocalMachine.OpenSubKey("Software\Minedex Power Budget", True)
             devicefolder.Text = rk.GetValue("Path", "")
             ' "Never" is the default when no sync has been recorded. It cannot convert to a Date,
             ' so the newest check falls back to desktop-newest.
