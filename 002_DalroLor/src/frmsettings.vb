@@ -94,15 +94,16 @@ Public Class frmsettings
         Dim profl As New System.IO.FileInfo(loader.profiletoload)
         strprofile = profl.Name.Replace(profl.Extension, "")
 
-        ' showreg decides whether the dialog opens on the Register tab or the General tab.
+        ' showreg decides whether the dialog opens on the Register tab or the General tab. The page
+        ' is brought to front before it is selected: Mono reorders the tabs on BringToFront.
         If showreg = True Then
-            tabs.SelectedTab = tbregister
             tbregister.BringToFront()
+            tabs.SelectedTab = tbregister
             txregistername.Focus()
         Else
 
-            tabs.SelectedTab = tbgeneral
             tbgeneral.BringToFront()
+            tabs.SelectedTab = tbgeneral
             chshopdelete.Focus()
         End If
 

@@ -69,7 +69,7 @@ Public Class profiles
             item.Tag = fileinfo.FullName
             ' The default is matched by the full path stored in Tag, e.g. "Home.ppb" is shown as
             ' "Home (Default)".
-            If fileinfo.FullName = startprofile Then
+            If fileinfo.FullName = startprofile.Replace("\", IO.Path.DirectorySeparatorChar) Then
                 item.Text = fileinfo.Name.Replace(fileinfo.Extension, "") + " (Default)"
             Else
                 item.Text = fileinfo.Name.Replace(fileinfo.Extension, "")
@@ -101,7 +101,7 @@ Public Class profiles
 
     Public Sub focusdefault()
         For Each current As ListViewItem In ListView1.Items
-            If current.Tag = profiletoload Then
+            If current.Tag = profiletoload.Replace("\", IO.Path.DirectorySeparatorChar) Then
 
                 ListView1.Focus()
 
@@ -119,7 +119,7 @@ Public Class profiles
 
     Public Sub focusnewdefault()
         For Each current As ListViewItem In ListView1.Items
-            If current.Tag = startprofile Then
+            If current.Tag = startprofile.Replace("\", IO.Path.DirectorySeparatorChar) Then
 
                 ListView1.Focus()
 
@@ -237,7 +237,7 @@ Public Class profiles
                 mndelete.Enabled = True
 
                 ' The profile already loaded can be neither deleted nor loaded again.
-                If lvwitem.Tag = profiletoload Then
+                If lvwitem.Tag = profiletoload.Replace("\", IO.Path.DirectorySeparatorChar) Then
                     mndelete.Enabled = False
                     OK_Button.Enabled = False
 
@@ -247,7 +247,7 @@ Public Class profiles
                     btnsetdefault.Enabled = True
                 End If
 
-                If lvwitem.Tag = startprofile Then
+                If lvwitem.Tag = startprofile.Replace("\", IO.Path.DirectorySeparatorChar) Then
                     btnsetdefault.Enabled = False
                 Else
                     btnsetdefault.Enabled = True

@@ -1,0 +1,147 @@
+Imports System.IO
+Imports Microsoft.Win32
+Imports DalroLor
+
+''' <summary>Calendar, reports, profiles, settings and registration, unregistered.</summary>
+Public Class ScreenTests
+    Implements IDisposable
+
+    Public Sub New()
+        Program.Reset()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Program.Quit()
+    End Sub
+
+    Private Shared Function StartWithItems() As Form1
+        Dim f = Program.Start()
+        Using d As New Dialogs(MoneyTests.Expense("Rent", "500", "Bank", "Monthly"))
+            f.tsnewexpense.PerformClick()
+        End Using
+        Using d As New Dialogs(MoneyTests.Income("Pay", "2000", "Bank", "Monthly"))
+            f.tsnewincome.PerformClick()
+        End Using
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub CalendarShowsItemsOnTheirDueDay()
+        Dim f = StartWithItems()
+        Dialogs.Click(f.calendarlink)
+        Assert.Equal("Calendar", f.lbshowing.Text)
+        Dim texts = Dialogs.AllControls(f.calendarback).OfType(Of Label)().Select(Function(l) l.Text).ToList()
+        Assert.Contains(texts, Function(t) t.Contains("Rent"))
+        Assert.Contains(texts, Function(t) t.Contains("Pay"))
+    End Sub
+
+    <Fact>
+    Public Sub EveryReportGetsItsData()
+        Dim f = StartWithItems()
+        Dialogs.Click(f.reportslink)
+        Dim nodes = f.TreeView1.Nodes.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(n.Nodes.Cast(Of TreeNode)())).Where(Function(n) n.Nodes.Count = 0).ToList()
+        Assert.Equal(11, nodes.Count)
+        Dim shown As New List(Of String)
+        For Each node In nodes.Where(Function(n) Not n.Text.StartsWith("Shopping") AndAlso Not n.Text.Contains("Shopping"))
+            f.TreeView1.SelectedNode = node
+            Dialogs.Pump(20)
+            shown.Add(f.pnreports.LocalReport.ReportEmbeddedResource)
+            Assert.NotEmpty(f.pnreports.LocalReport.DataSources)
+            Assert.Contains(Dialogs.AllControls(f.pnreports).OfType(Of DataGridView)(), Function(g) g.Rows.Count > 0)
+        Next
+        Assert.Contains("DalroLor.Income vs Expenses.rdlc", shown)
+        f.TreeView1.SelectedNode = nodes.First(Function(n) n.Text.Contains("Stores") OrElse n.Text.Contains("Store"))
+        Assert.True(f.pnnoitems.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub NewProfileIsCreatedAndLoaded()
+        Dim f = Program.Start()
+        Using d As New Dialogs(Sub(x)
+                                   Dim p = CType(x, newprofile)
+                                   For Each name In {" ", "a/b", "Data"}
+                                       p.txprofilename.Text = name
+                                       p.OK_Button.PerformClick()
+                                   Next
+                                   p.txprofilename.Text = "Home"
+                                   p.OK_Button.PerformClick()
+                               End Sub, Dialogs.Press("OK"), Dialogs.Press("OK"), Dialogs.Press("OK"))
+            f.tsnewprofile.PerformClick()
+            Assert.Contains("Enter a name", d.Shown(1))
+            Assert.Contains("can not contain", d.Shown(2))
+            Assert.Contains("already exists", d.Shown(3))
+        End Using
+        Assert.True(File.Exists(Path.Combine(Program.Folder, "Data", "Home.ppb")))
+        Assert.Equal(Path.Combine(Program.Folder, "Data", "Home.ppb"), Path.GetFullPath(loader.profiletoload))
+        Assert.Equal(0, f.Ds.Bills.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub OpenProfileMarksTheDefaultAndLoadsAnother()
+        Dim f = StartWithItems()
+        File.Copy(loader.profiletoload, Path.Combine(Program.Folder, "Data", "Home.ppb"))
+        Dim listed As String() = Nothing
+        Using d As New Dialogs(Sub(x)
+                                   Dim p = CType(x, profiles)
+                                   listed = p.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t).ToArray()
+                                   Dim home = p.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Home")
+                                   home.Focused = True
+                                   home.Selected = True
+                                   p.OK_Button.PerformClick()
+                               End Sub)
+            f.tsopenprofile.PerformClick()
+        End Using
+        Assert.Equal({"Data (Default)", "Home"}, listed)
+        Assert.EndsWith("Home.ppb", loader.profiletoload)
+        Assert.Equal("Rent", f.Ds.Bills.Rows(0)("Name"))
+    End Sub
+
+    <Fact>
+    Public Sub SettingsAreInForceAfterARestart()
+        Dim f = Program.Start()
+        Using d As New Dialogs(Sub(x)
+                                   Dim s = CType(x, frmsettings)
+                                   s.chexpensedelete.Checked = False
+                                   s.chincomeworkdays.Checked = False
+                                   s.chtooltips.Checked = False
+                                   s.chshowprofile.Checked = True
+                                   s.chenablesync.Checked = True
+                                   s.rbreplacenewer.Checked = True
+                                   s.OK_Button.PerformClick()
+                               End Sub)
+            Dialogs.Click(f.btnsettings)
+        End Using
+        Program.Quit()
+        loader.defaultexpensedelete = True
+        loader.defaultincomeworkdaysonly = True
+        loader.showtt = True
+        loader.showprofile = False
+        loader.devicesyncmode = 0
+        f = Program.Start()
+        Assert.False(loader.defaultexpensedelete)
+        Assert.False(loader.defaultincomeworkdaysonly)
+        Assert.False(loader.showtt)
+        Assert.True(loader.showprofile)
+        Assert.Equal(3, loader.devicesyncmode)
+        Assert.True(f.syncbutton.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub StatusBarLinkOpensRegisterAndAWrongSerialIsRefused()
+        Dim f = Program.Start()
+        Dim tab As String = Nothing
+        Using d As New Dialogs(Sub(x)
+                                   Dim s = CType(x, frmsettings)
+                                   tab = s.tabs.SelectedTab.Text
+                                   s.txregistername.Text = "Pat Tester"
+                                   s.txregisterkey.Text = "00000"
+                                   s.Cancel_Button.PerformClick()
+                               End Sub, Dialogs.Press("OK"))
+            f.tsregistered.PerformClick()
+            Assert.Contains("Wrong key", d.Shown(1))
+        End Using
+        Assert.Contains("Regist", tab)
+        Assert.False(StartUpTest.registered)
+        Assert.Equal("Unregistered Version", f.tsregistered.Text)
+    End Sub
+End Class
