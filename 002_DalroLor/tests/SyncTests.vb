@@ -108,6 +108,8 @@ Public Class SyncTests
     <Fact>
     Public Sub NewerCopyWins()
         StartDevice()
+        ' The dates compared are kept to the second: the desktop's change comes a second later.
+        Threading.Thread.Sleep(1100)
         Dim f = Sync(3)
         Assert.Equal({"Desk rent"}, DeviceTakesOver())
     End Sub
