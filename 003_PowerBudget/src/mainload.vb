@@ -101,6 +101,16 @@ Module mainload
         Form1.Refresh()
     End Function
 
+    ''' <summary>Lays out a dialog's fields one under another, each with its title on the left.</summary>
+    Public Sub layoutfields(ByVal frm As Form, ByVal fields() As Control, ByVal titles() As String)
+        For i As Integer = 0 To fields.Length - 1
+            frm.Controls.Add(New Label With {.Text = titles(i), .Location = New Point(8, 5 + i * 23), .Size = New Size(70, 21)})
+            fields(i).Location = New Point(78, 3 + i * 23)
+            fields(i).Size = New Size(146, 21)
+            frm.Controls.Add(fields(i))
+        Next
+    End Sub
+
     Public Sub fillcombo(ByVal cbo As ComboBox, ByVal ar As Array)
         For Each itm As String In ar
             cbo.Items.Add(itm)

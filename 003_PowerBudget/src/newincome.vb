@@ -27,12 +27,7 @@ Public Class newincome
         txincomenote.Multiline = True
         Dim fields() As Control = {txincomename, txincomeamount, cbincomeaccount, cbincomefrequency, cbincomecategory, txincsd, txinced, cbincomemethod, txincomenote}
         Dim titles() As String = {"Income:", "Amount:", "Account:", "Frequency:", "Category:", "Start Date:", "End Date:", "Method:", "Notes:"}
-        For i As Integer = 0 To fields.Length - 1
-            Me.Controls.Add(New Label With {.Text = titles(i), .Location = New Point(8, 5 + i * 23), .Size = New Size(70, 21)})
-            fields(i).Location = New Point(78, 3 + i * 23)
-            fields(i).Size = New Size(146, 21)
-            Me.Controls.Add(fields(i))
-        Next
+        layoutfields(Me, fields, titles)
         txincomenote.Height = 40
         Me.ClientSize = New Size(240, 268)
         Me.Text = "Income Item"

@@ -27,12 +27,7 @@ Public Class newshopping
         txshopnotes.Multiline = True
         Dim fields() As Control = {txshopitmname, txshquantity, txshopprice, cbostorename, cboshopcategory, cbshitemfor, chbought, txshopnotes}
         Dim titles() As String = {"Item:", "Quantity:", "Price:", "Store:", "Category:", "Item For:", "Bought:", "Notes:"}
-        For i As Integer = 0 To fields.Length - 1
-            Me.Controls.Add(New Label With {.Text = titles(i), .Location = New Point(8, 5 + i * 23), .Size = New Size(70, 21)})
-            fields(i).Location = New Point(78, 3 + i * 23)
-            fields(i).Size = New Size(146, 21)
-            Me.Controls.Add(fields(i))
-        Next
+        layoutfields(Me, fields, titles)
         txshopnotes.Height = 40
         Me.ClientSize = New Size(240, 268)
         Me.Text = "Shopping Item"
