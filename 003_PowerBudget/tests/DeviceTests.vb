@@ -221,21 +221,33 @@ Public Class DeviceTests
     Public Sub ChartsAndCalendarOpen()
         Dim f = Device.Start()
         Dim charts As String = Nothing, calendar As String = Nothing
+        Dim days As String = Nothing
         Using d As New Dialogs(Sub(x)
                                    charts = x.Text
+                                   For Each chart As MenuItem In Dialogs.FindMenu(x.Menu.MenuItems, "Select Chart").MenuItems
+                                       If chart.Text <> "-" Then chart.PerformClick()
+                                   Next
+                                   CType(x, frmcharts).MenuItem5.PerformClick()
                                    x.Close()
                                End Sub,
                                Sub(x)
                                    Dim c = CType(x, frmCalendar)
                                    calendar = c.lbcalexpense.Text & "|" & c.lbcalincome.Text
+                                   Dim keydown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                                   keydown.Invoke(c, {New KeyEventArgs(Keys.Right)})
+                                   keydown.Invoke(c, {New KeyEventArgs(Keys.Enter)})
+                                   days = (c.DateTimePicker1.Value.Date - Today).Days & "|" & c.lbcalexpense.Text
                                    x.Close()
                                End Sub)
             Device.Menu(f, "Show Charts")
             Device.Menu(f, "Show Calendar")
             Assert.Empty(Dialogs.Errors)
+            Assert.DoesNotContain(d.Shown, Function(s) s.StartsWith("error"))
         End Using
         Assert.NotNull(charts)
         Assert.Equal({500D, 2000D}, calendar.Split("|"c).Select(Function(v) CDec(v)).ToArray())
+        Assert.Equal(1, CInt(days.Split("|"c)(0)))
+        Assert.Equal(0D, CDec(days.Split("|"c)(1)))
     End Sub
 
     <Fact>
