@@ -22,6 +22,9 @@ Public Class Program
         loader.defaultexpensedelete = True
         loader.defaultincomedelete = True
         loader.defaultshopdelete = True
+        loader.defaultbillworkdaysonly = True
+        loader.defaultincomeworkdaysonly = True
+        loader.showtt = True
         loader.showprofile = False
         loader.devicesyncmode = 0
     End Sub
