@@ -33,6 +33,16 @@ Public Class ScreenTests
         Dim texts = Dialogs.AllControls(f.calendarback).OfType(Of Label)().Select(Function(l) l.Text).ToList()
         Assert.Contains(texts, Function(t) t.Contains("Rent"))
         Assert.Contains(texts, Function(t) t.Contains("Pay"))
+        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim today = Dialogs.AllControls(f.calendarback).OfType(Of Panel)().First(Function(p) CStr(p.Tag) = CStr(Date.Today.Day))
+        GetType(Control).GetMethod("OnMouseDown", flags).Invoke(today, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Assert.Contains("500", f.sb1.Text)
+        f.tsshowexpenses.PerformClick()
+        Assert.DoesNotContain(Dialogs.AllControls(f.calendarback).OfType(Of Label)(), Function(l) l.Visible AndAlso l.Text.Contains("Rent"))
+        f.tsshowexpenses.PerformClick()
+        Dim rent = Dialogs.AllControls(f.calendarback).OfType(Of Label)().First(Function(l) l.Text.Contains("Rent"))
+        GetType(Control).GetMethod("OnDoubleClick", flags).Invoke(rent, {EventArgs.Empty})
+        Assert.Equal("Expenses", f.lbshowing.Text)
     End Sub
 
     <Fact>
@@ -51,6 +61,14 @@ Public Class ScreenTests
         Next
         Assert.Contains("DalroLor.Income vs Expenses.rdlc", shown)
         f.TreeView1.SelectedNode = nodes.First(Function(n) n.Text.Contains("Stores") OrElse n.Text.Contains("Store"))
+        Assert.True(f.pnnoitems.Visible)
+        Dim links As New Dictionary(Of ToolStripItem, String) From {{f.tsmonthoutlook, "Income vs Expenses"}, {f.tsexpensebycategory, "Expenses by Category"}, {f.tsincomebycategory, "Income by Account"}}
+        For Each link In links
+            Dialogs.Click(f.overviewlink)
+            link.Key.PerformClick()
+            Assert.Equal("DalroLor." & link.Value & ".rdlc", f.pnreports.LocalReport.ReportEmbeddedResource)
+        Next
+        f.tsshoppingbystory.PerformClick()
         Assert.True(f.pnnoitems.Visible)
     End Sub
 
@@ -97,6 +115,41 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub ProfilesDialogGuardsSetsDefaultCreatesAndDeletes()
+        Dim f = StartWithItems()
+        File.Copy(loader.profiletoload, Path.Combine(Program.Folder, "Data", "Home.ppb"))
+        Dim guarded As Boolean, listed As String() = Nothing
+        Dim pick = Sub(p As profiles, text As String)
+                       Dim item = p.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text.StartsWith(text))
+                       item.Focused = True
+                       item.Selected = True
+                   End Sub
+        Using d As New Dialogs(Sub(x)
+                                   Dim p = CType(x, profiles)
+                                   pick(p, "Data")
+                                   guarded = Not p.mndelete.Enabled AndAlso Not p.OK_Button.Enabled
+                                   pick(p, "Home")
+                                   p.btnsetdefault.PerformClick()
+                                   p.btncreatenew.PerformClick()
+                                   pick(p, "Work")
+                                   p.mndelete.PerformClick()
+                                   listed = p.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t).ToArray()
+                                   p.Cancel_Button.PerformClick()
+                               End Sub,
+                               Sub(x)
+                                   CType(x, newprofile).txprofilename.Text = "Work"
+                                   CType(x, newprofile).OK_Button.PerformClick()
+                               End Sub, Dialogs.Press("Yes"))
+            f.tsopenprofile.PerformClick()
+            Assert.Contains("Delete the Profile 'Work'?", d.Shown(2))
+        End Using
+        Assert.True(guarded)
+        Assert.Equal({"Data", "Home (Default)"}, listed)
+        Assert.False(File.Exists(Path.Combine(Program.Folder, "Data", "Work.ppb")))
+        Assert.EndsWith("Home.ppb", CStr(Registry.LocalMachine.OpenSubKey("Software\Minedex Design\Power Budget").GetValue("SP")))
+    End Sub
+
+    <Fact>
     Public Sub SettingsAreInForceAfterARestart()
         Dim f = Program.Start()
         Using d As New Dialogs(Sub(x)
@@ -111,6 +164,7 @@ Public Class ScreenTests
                                End Sub)
             Dialogs.Click(f.btnsettings)
         End Using
+        Assert.Equal("Data", f.ToolStripStatusLabel1.Text.Trim())
         Program.Quit()
         loader.defaultexpensedelete = True
         loader.defaultincomeworkdaysonly = True
@@ -124,6 +178,7 @@ Public Class ScreenTests
         Assert.True(loader.showprofile)
         Assert.Equal(3, loader.devicesyncmode)
         Assert.True(f.syncbutton.Visible)
+        Assert.Equal("Data", f.ToolStripStatusLabel1.Text.Trim())
     End Sub
 
     <Fact>
