@@ -126,6 +126,11 @@ Public Class DeviceTests
         End Using
         Assert.DoesNotContain("<Name>Rent</Name>", Saved())
         Assert.Contains("<delexpense>", Saved())
+        Using d As New Dialogs()
+            Device.Menu(f, "Overview")
+            Assert.Empty(d.Shown)
+        End Using
+        Assert.Equal(0D, CDec(f.lbtotalexpenses.Text))
     End Sub
 
     <Fact>
