@@ -111,6 +111,17 @@ Module mainload
         Next
     End Sub
 
+    ''' <summary>
+    ''' For a dialog laid out by layoutfields: names the field still missing by its title, focuses
+    ''' it and returns True; returns False when nothing is missing.
+    ''' </summary>
+    Public Function reportmissing(ByVal frm As Form, ByVal missing As Control, ByVal item As String) As Boolean
+        If missing Is Nothing Then Return False
+        MsgBox("Enter a valid " & item & " " & frm.Controls(frm.Controls.IndexOf(missing) - 1).Text.TrimEnd(":"c))
+        missing.Focus()
+        Return True
+    End Function
+
     Public Sub fillcombo(ByVal cbo As ComboBox, ByVal ar As Array)
         For Each itm As String In ar
             cbo.Items.Add(itm)

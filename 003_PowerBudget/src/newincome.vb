@@ -94,10 +94,7 @@ Public Class newincome
         ElseIf cbincomemethod.Text = "" Then
             missing = cbincomemethod
         End If
-        If missing Is Nothing Then Return False
-        MsgBox("Enter a valid Income " & Me.Controls(Me.Controls.IndexOf(missing) - 1).Text.TrimEnd(":"c))
-        missing.Focus()
-        Return True
+        Return reportmissing(Me, missing, "Income")
     End Function
 
     Private Sub newincome_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing

@@ -61,10 +61,7 @@ Public Class newshopping
         ElseIf cboshopcategory.Text = "" Then
             missing = cboshopcategory
         End If
-        If missing Is Nothing Then Return False
-        MsgBox("Enter a valid Shopping " & Me.Controls(Me.Controls.IndexOf(missing) - 1).Text.TrimEnd(":"c))
-        missing.Focus()
-        Return True
+        Return reportmissing(Me, missing, "Shopping")
     End Function
 
     Private Sub newshopping_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
