@@ -375,6 +375,7 @@ Public Class Editor
                 main.newcatname = ""
                 Dim newlst As New newlist
                 newlst.ShowDialog()
+                newlst.Dispose()
                 If main.newcatname = "" Then Exit Sub
                 lbwords.Items.Clear()
                 ' Saving the empty list creates the file, so loadfromfile and loadgames then find
@@ -476,6 +477,7 @@ Public Class Editor
         Try
             Dim newlst As New newlist
             newlst.ShowDialog()
+            newlst.Dispose()
             If main.newcatname = "" Then Exit Sub
             ' The words are written under the new name before the old file is deleted.
             savelist(main.newcatname)

@@ -78,7 +78,7 @@ Public Class Form1
     End Sub
 
     ' check letter clicked
-    Public Sub letterkeydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ls.KeyDown
+    Public Sub letterkeydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         ' Letter keys are routed to their own button whatever button sent the event. Select
         ' guesses the focused button's letter.
         Dim btn As Button = CType(sender, Button)
@@ -443,6 +443,7 @@ do2:
                     If res = DialogResult.Yes Then
                         Dim e As New Editor
                         e.ShowDialog()
+                        e.Dispose()
                         newgame()
                     End If
                     Exit Sub
@@ -966,7 +967,7 @@ do_ur:
         Try
             Dim col As Panel
             For Each col In livesctrls
-                If col.ForeColor = Color.Red Then
+                If col.BackColor = Color.Gray Then
                     col.BackColor = Color.Gray
                 Else
                     col.BackColor = getreallydark(loadedwm5color)
@@ -1375,6 +1376,7 @@ other:
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         Dim ed As New Editor
         ed.ShowDialog()
+        ed.Dispose()
         ' The list is reloaded only when the editor set the flag, and the flag is cleared here.
         If menuchanged = True Then
             loadgames()
@@ -1385,6 +1387,7 @@ other:
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         Dim ed As New frmsettings
         ed.ShowDialog()
+        ed.Dispose()
         ' Colours are re-applied only when settings set the flag, and the flag is cleared here.
         If colorchanged = True Then
             setbackgrounds()
@@ -1396,11 +1399,13 @@ other:
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         Dim fs As New frmscore
         fs.ShowDialog()
+        fs.Dispose()
     End Sub
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
         Dim fs As New frmabout
         fs.ShowDialog()
+        fs.Dispose()
         ' Registration may change inside the About dialog. Registered copies rebuild the
         ' categories, which also re-enables the menu.
         If Not registered Then

@@ -66,6 +66,7 @@ Module main
       If result = DialogResult.Yes Then
         Dim frmabout As New frmabout
         frmabout.ShowDialog()
+        frmabout.Dispose()
       Else
         Exit Sub
       End If
@@ -74,6 +75,7 @@ Module main
       If result = DialogResult.Yes Then
         Dim frmabout As New frmabout
         frmabout.ShowDialog()
+        frmabout.Dispose()
       Else
         Exit Sub
       End If

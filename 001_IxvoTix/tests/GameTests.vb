@@ -71,6 +71,43 @@ Public Class GameTests
     End Sub
 
     <Fact>
+    Public Sub AKeyTypedOnTheSButtonIsGuessedOnce()
+        Using d As New Dialogs(Dialogs.Press("Yes"), Dialogs.Press("No"))
+            Dim f = Start()
+            Dim letters = Hidden(f)
+            Dim last = letters.Last()
+            For Each l In letters.Take(letters.Count - 1)
+                Letter(f, l).PerformClick()
+            Next
+            ' The winning key reaches the focused S button; Play again starts a new word.
+            f.ls.Focus()
+            Dim key = New KeyEventArgs(CType([Enum].Parse(GetType(Keys), last), Keys))
+            GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.ls, {key})
+            Dialogs.Pump()
+            Assert.Contains("You Won!", d.Shown(0))
+            Assert.NotEqual("pressed", Letter(f, last).Tag)
+            Assert.NotEqual(Color.Gray, f.t1.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ColourChangeKeepsLostLives()
+        Using d As New Dialogs(Sub(s)
+                                   CType(s, frmsettings).clblack.PerformClick()
+                                   s.Close()
+                               End Sub)
+            Dim f = Start()
+            Dim word = Hidden(f)
+            For Each b In f.pnguesses.Controls.OfType(Of Button)().Where(Function(x) Not word.Contains(x.Text)).Take(2)
+                b.PerformClick()
+            Next
+            Menu(f, "Settings")
+            Assert.Equal({Color.Gray, Color.Gray}, {f.t1.BackColor, f.t2.BackColor})
+            Assert.NotEqual(Color.Gray, f.t3.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WinCountsAndAsksToPlayAgain()
         Using d As New Dialogs(Dialogs.Press("No"))
             Dim f = Start()
@@ -270,8 +307,9 @@ Public Class GameTests
         Dim owner = Registry.CurrentUser.CreateSubKey("ControlPanel\Owner")
         owner.SetValue("name", "Pat Tester")
         owner.Close()
-        Dim state As String = Nothing
+        Dim state As String = Nothing, about As Form = Nothing
         Using d As New Dialogs(Sub(f)
+                                   about = f
                                    Dim a = CType(f, frmabout)
                                    a.TextBox1.Text = "00000"
                                    state = a.lbreginfo.Text
@@ -281,6 +319,8 @@ Public Class GameTests
             Assert.Contains("Wrong key", d.Shown(1))
         End Using
         Assert.Equal("Not Registered", state)
+        ' Left to Mono's finalizer, a dialog's Dispose re-lays its owner with freed fonts and ends the program.
+        Assert.True(about.IsDisposed)
         Assert.Null(Stored("Key"))
         Assert.False(IxvoTix.main.registered)
     End Sub
