@@ -123,6 +123,27 @@ Public Class Dialogs
         Return dir
     End Function
 
+    ''' <summary>
+    ''' Points xdg-open's browser at a script that records the link it is given; Opened then waits
+    ''' for it and returns it.
+    ''' </summary>
+    Public Shared Function Browser() As String
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "browser-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Dim script = IO.Path.Combine(dir, "browser")
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & dir & "/part"" && mv """ & dir & "/part"" """ & dir & "/url""" & vbLf)
+        Environment.SetEnvironmentVariable("BROWSER", "/bin/sh " & script)
+        Return IO.Path.Combine(dir, "url")
+    End Function
+
+    Public Shared Function Opened(ByVal record As String) As String
+        Dim until = DateTime.Now.AddSeconds(10)
+        Do Until IO.File.Exists(record) OrElse DateTime.Now > until
+            Pump(50)
+        Loop
+        Return If(IO.File.Exists(record), IO.File.ReadAllText(record).Trim(), Nothing)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         poll.Stop()
         poll.Dispose()

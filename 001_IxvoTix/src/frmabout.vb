@@ -24,6 +24,12 @@ Public Class frmabout
       myprogram.UseShellExecute = windowsshell
       myprogram.FileName = mfile
       myprogram.Arguments = args
+      ' Mono's shell execute does not reach the desktop's handler of a URL: xdg-open does.
+      If windowsshell AndAlso Environment.OSVersion.Platform = PlatformID.Unix Then
+        myprogram.FileName = "xdg-open"
+        myprogram.Arguments = mfile
+        myprogram.UseShellExecute = False
+      End If
       Diagnostics.Process.Start(myprogram)
 
     Catch ex As Exception

@@ -326,6 +326,18 @@ Public Class GameTests
     End Sub
 
     <Fact>
+    Public Sub MoreProductsOpensInTheDesktopBrowser()
+        Dim visited = Dialogs.Browser()
+        Using d As New Dialogs(Dialogs.Press("No"), Sub(f)
+                                                        Dialogs.Press("More Products")(f)
+                                                        f.Close()
+                                                    End Sub)
+            Menu(Start(), "About/Registration")
+        End Using
+        Assert.Equal("http://www.softwarehouse.example", Dialogs.Opened(visited))
+    End Sub
+
+    <Fact>
     Public Sub QuitClosesTheGame()
         Dim f = Start()
         Menu(f, "Quit")

@@ -315,22 +315,22 @@ Public Class frmsettings
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start("http://www.softvendor.example/DalroLor.htm")
+        openlink("http://www.softvendor.example/DalroLor.htm")
 
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        System.Diagnostics.Process.Start("http://www.softvendor.example/DalroLor.htm")
+        openlink("http://www.softvendor.example/DalroLor.htm")
 
     End Sub
 
     Private Sub LinkLabel4_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
-        System.Diagnostics.Process.Start("http://www.softvendor.example/products_info.htm")
+        openlink("http://www.softvendor.example/products_info.htm")
 
     End Sub
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
-        System.Diagnostics.Process.Start("mailto:info@softvendor.example")
+        openlink("mailto:info@softvendor.example")
     End Sub
 
     Private Sub chshowprofile_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chshowprofile.CheckedChanged

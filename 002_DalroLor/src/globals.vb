@@ -65,6 +65,20 @@ Module loader
             Return ss
         End If
     End Function
+
+    ''' <summary>
+    ''' Opens a web or mail link. Mono's shell execute does not reach the desktop's handler of a
+    ''' URL: xdg-open does.
+    ''' </summary>
+    Public Sub openlink(ByVal url As String)
+        Dim link As New ProcessStartInfo(url)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            link.FileName = "xdg-open"
+            link.Arguments = url
+            link.UseShellExecute = False
+        End If
+        Process.Start(link)
+    End Sub
 End Module
 
 ''' <summary>
@@ -375,7 +389,7 @@ Public Module StartUpTest
             Dim response As System.Windows.Forms.DialogResult
             response = MessageBox.Show("Error, 'SmartPhone Theme Organizer' requires Microst .Net Framework installed on your Computer, would you like to visit the download page now?", "Error Loading .Net Framework", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
             If response = Windows.Forms.DialogResult.Yes Then
-                Process.Start("http://www.microsoft.com/downloads/details.aspx?familyid=0856EACB-4362-4B0D-8EDD-AAB15C5E04F5&displaylang=en")
+                openlink("http://www.microsoft.com/downloads/details.aspx?familyid=0856EACB-4362-4B0D-8EDD-AAB15C5E04F5&displaylang=en")
             End If
             Application.Exit()
         End If

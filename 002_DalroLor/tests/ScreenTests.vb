@@ -182,6 +182,20 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub MailLinkOpensInTheDesktopMailer()
+        Dim f = Program.Start()
+        Dim visited = Dialogs.Browser()
+        Using d As New Dialogs(Sub(x)
+                                   Dim s = CType(x, frmsettings)
+                                   GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(s.LinkLabel3, {New LinkLabelLinkClickedEventArgs(s.LinkLabel3.Links(0))})
+                                   s.Cancel_Button.PerformClick()
+                               End Sub)
+            Dialogs.Click(f.btnsettings)
+        End Using
+        Assert.Equal("mailto:info@softvendor.example", Dialogs.Opened(visited))
+    End Sub
+
+    <Fact>
     Public Sub StatusBarLinkOpensRegisterAndAWrongSerialIsRefused()
         Dim f = Program.Start()
         Dim tab As String = Nothing

@@ -84,6 +84,12 @@ Public Class frmSettings
             myprocess.UseShellExecute = windowsshell
             myprocess.FileName = mfile
             myprocess.Arguments = args
+            ' Mono's shell execute does not reach the desktop's handler of a URL: xdg-open does.
+            If windowsshell AndAlso Environment.OSVersion.Platform = PlatformID.Unix Then
+                myprocess.FileName = "xdg-open"
+                myprocess.Arguments = mfile
+                myprocess.UseShellExecute = False
+            End If
             Process.Start(myprocess)
         Catch ex As Exception
 

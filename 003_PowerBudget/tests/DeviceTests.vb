@@ -191,6 +191,19 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub ProductLinkOpensInTheDesktopBrowser()
+        Dim f = Device.Start()
+        Dim visited = Dialogs.Browser()
+        Using d As New Dialogs(Dialogs.Press("No"), Sub(x)
+                                                        Dialogs.Click(CType(x, frmSettings).LinkLabel1)
+                                                        x.Close()
+                                                    End Sub)
+            Device.Menu(f, "Settings")
+        End Using
+        Assert.Equal("http://www.lymadesign.example/pocketpowerbudget.htm", Dialogs.Opened(visited))
+    End Sub
+
+    <Fact>
     Public Sub RegisterRefusesAWrongSerial()
         Dim owner = Registry.CurrentUser.CreateSubKey("ControlPanel\Owner")
         owner.SetValue("name", "Pat Tester")
