@@ -19,8 +19,8 @@ Partial Public Class Form1
 
         ' Label positions come from the current form height, so layout is recomputed on every
         ' call. graphbottom is measured from these labels.
-        lbexp.Top = Me.Height - (20 * vgaint)
-        lbinc.Top = Me.Height - (20 * vgaint)
+        lbexp.Top = Me.ClientSize.Height - (20 * vgaint)
+        lbinc.Top = Me.ClientSize.Height - (20 * vgaint)
 
         graphbottom = lbexp.Top - (2 * vgaint)
         removechecks()
@@ -71,7 +71,7 @@ Partial Public Class Form1
             Dim totheigth As Integer
             Dim bheigthf, iheigthf As Decimal
             Dim bheigths, iheigths As Decimal
-            totheigth = Me.Height - (lbexp.Height + lbamountleft.Bottom)
+            totheigth = Me.ClientSize.Height - (lbexp.Height + lbamountleft.Bottom)
             ' The both-zero case is handled first because the proportional branches below divide
             ' by the larger total.
             If incomeint = 0 And expenseint = 0 Then

@@ -495,8 +495,6 @@ Partial Public Class Form1
         Catch ex As Exception
 
         End Try
-        ' Remembered so the shopping view can be sorted again on the same column later.
-        Me.shoppingsortcolumn = column
         ' A second click on the same column sorts it descending. A third click sees "X DESC",
         ' which is not equal to "X", so it goes back to ascending.
         If Me.ShoppingBindingSource.Sort = column Then
@@ -504,6 +502,8 @@ Partial Public Class Form1
         Else
             Me.ShoppingBindingSource.Sort = column
         End If
+        ' Remembered, with its direction, so the shopping view can be sorted again the same way later.
+        Me.shoppingsortcolumn = Me.ShoppingBindingSource.Sort
         sortbought()
 
     End Sub
@@ -701,10 +701,13 @@ Partial Public Class Form1
                     incomesortcolumn = column
             End Select
 
-            If dbsource.Sort = column Then
-                dbsource.Sort = column & " DESC"
+            ' Sorted through the binding source's DataView: Mono's BindingSource.Sort refuses a
+            ' column name with a space, and the view takes it in brackets.
+            Dim view As DataView = CType(dbsource.List, DataView)
+            If view.Sort = "[" & column & "]" Then
+                view.Sort = "[" & column & "] DESC"
             Else
-                dbsource.Sort = column
+                view.Sort = "[" & column & "]"
             End If
             sortmoneyview()
 

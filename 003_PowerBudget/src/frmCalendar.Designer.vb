@@ -143,6 +143,7 @@
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.AutoScroll = True
+        Me.KeyPreview = True
         Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.Controls.Add(Me.pncal)
         Me.Menu = Me.mainMenu1

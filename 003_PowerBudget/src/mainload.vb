@@ -117,7 +117,8 @@ Module mainload
     ''' </summary>
     Public Function reportmissing(ByVal frm As Form, ByVal missing As Control, ByVal item As String) As Boolean
         If missing Is Nothing Then Return False
-        MsgBox("Enter a valid " & item & " " & frm.Controls(frm.Controls.IndexOf(missing) - 1).Text.TrimEnd(":"c))
+        Dim title As String = frm.Controls(frm.Controls.IndexOf(missing) - 1).Text.TrimEnd(":"c)
+        MsgBox("Enter a valid " & If(title = item, "", item & " ") & title)
         missing.Focus()
         Return True
     End Function

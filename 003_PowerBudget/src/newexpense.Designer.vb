@@ -195,7 +195,7 @@ Partial Class newexpense
         '
         'cbbillaccount
         '
-        Me.cbbillaccount.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbbillaccount.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDown
         Me.cbbillaccount.Location = New System.Drawing.Point(78, 49)
         Me.cbbillaccount.Name = "cbbillaccount"
         Me.cbbillaccount.Size = New System.Drawing.Size(146, 22)
@@ -251,7 +251,7 @@ Partial Class newexpense
         '
         'cbbillmethod
         '
-        Me.cbbillmethod.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbbillmethod.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDown
         Me.cbbillmethod.Location = New System.Drawing.Point(78, 142)
         Me.cbbillmethod.Name = "cbbillmethod"
         Me.cbbillmethod.Size = New System.Drawing.Size(146, 22)

@@ -63,6 +63,61 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub FirstExpenseTakesATypedAccountAndMethod()
+        Device.Reset(False)
+        Dim f = Device.Start()
+        Using d As New Dialogs(Sub(x)
+                                   Dim b = CType(x, newexpense)
+                                   Dialogs.Type(b.txbillname, "Rent")
+                                   Dialogs.Type(b.txbillamount, "280")
+                                   Dialogs.Type(b.cbbillaccount, "Bank")
+                                   Dialogs.Type(b.cbbillmethod, "Cash")
+                                   b.cbbillcategory.SelectedItem = "Rent"
+                                   b.cbbillfrequency.SelectedItem = "Monthly"
+                                   b.Close()
+                                   If b.Visible Then b.MenuItem1.PerformClick()
+                               End Sub)
+            Device.Menu(f, "Expense Item")
+            Assert.Equal(1, d.Shown.Count)
+        End Using
+        Dim row = Assert.Single(f.Ds.Bills.Rows.Cast(Of DataRow)())
+        Assert.Equal({"Rent", "Bank", "Cash"}, {row("Name"), row("Account"), row("Payment Method")})
+    End Sub
+
+    ''' <summary>Clicks a list's column header and returns the names in the order then shown.</summary>
+    Private Shared Function SortBy(ByVal list As ListView, ByVal header As String) As String()
+        Dim column = list.Columns.Cast(Of ColumnHeader)().First(Function(c) c.Text = header).Index
+        GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list, {New ColumnClickEventArgs(column)})
+        Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ShoppingSortsDescendingOnASecondClick()
+        Dim f = Device.Start()
+        f.Ds.Shopping.Rows.Add(False, "Eggs", 4, "Market", "Groceries", 0.5D, "N/A", 2D, "", Now)
+        Device.Menu(f, "Shopping")
+        Assert.Equal({"Eggs", "Milk"}, SortBy(f.lvdisplay, "Item"))
+        Assert.Equal({"Milk", "Eggs"}, SortBy(f.lvdisplay, "Item"))
+    End Sub
+
+    <Fact>
+    Public Sub ExpensesSortByMonthlyBothWays()
+        Dim f = Device.Start()
+        f.Ds.Bills.Rows.Add("Phone", 30D, "Bank", "Cash", "Monthly", "Telephone", Today, Today, 30D, "", Now, "1:2:False")
+        Device.Menu(f, "Expenses")
+        Assert.Equal({"Phone", "Rent"}, SortBy(f.lvincbils, "Monthly"))
+        Assert.Equal({"Rent", "Phone"}, SortBy(f.lvincbils, "Monthly"))
+    End Sub
+
+    <Fact>
+    Public Sub OverviewBarsAndCaptionsStayInTheWindow()
+        Dim f = Device.Start()
+        Assert.InRange(f.lbexp.Bottom, 0, f.ClientSize.Height)
+        Assert.InRange(f.pbexpenses.Top, 0, f.lbexp.Top)
+        Assert.True(f.pbexpenses.Height > 1 AndAlso f.pbincome.Height > f.pbexpenses.Height)
+    End Sub
+
+    <Fact>
     Public Sub AddIncomeAndShoppingItems()
         Dim f = Device.Start()
         Using d As New Dialogs(Sub(x)
@@ -239,9 +294,12 @@ Public Class DeviceTests
     Public Sub ChartsAndCalendarOpen()
         Dim f = Device.Start()
         Dim charts As String = Nothing, calendar As String = Nothing
-        Dim days As String = Nothing
+        Dim days As String = Nothing, ratio As Double, alpha As Integer = -1
         Using d As New Dialogs(Sub(x)
                                    charts = x.Text
+                                   Dim bars = Dialogs.AllControls(x).OfType(Of PictureBox)().Where(Function(p) CStr(p.Tag) Like "*: *").ToDictionary(Function(p) CStr(p.Tag).Split(":"c)(0))
+                                   ratio = bars("Income").Height / bars("Expenses").Height
+                                   alpha = CType(bars("Income").Image, Bitmap).GetPixel(0, 0).A
                                    For Each chart As MenuItem In Dialogs.FindMenu(x.Menu.MenuItems, "Select Chart").MenuItems
                                        If chart.Text <> "-" Then chart.PerformClick()
                                    Next
@@ -251,9 +309,12 @@ Public Class DeviceTests
                                Sub(x)
                                    Dim c = CType(x, frmCalendar)
                                    calendar = c.lbcalexpense.Text & "|" & c.lbcalincome.Text
-                                   Dim keydown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                                   keydown.Invoke(c, {New KeyEventArgs(Keys.Right)})
-                                   keydown.Invoke(c, {New KeyEventArgs(Keys.Enter)})
+                                   ' Keys arrive at the focused date picker, as a key press does.
+                                   c.DateTimePicker1.Focus()
+                                   For Each key In {Keys.Right, Keys.Right, Keys.Left, Keys.Enter}
+                                       Device.Press(c.DateTimePicker1, key)
+                                   Next
+                                   Dialogs.Pump()
                                    days = (c.DateTimePicker1.Value.Date - Today).Days & "|" & c.lbcalexpense.Text
                                    x.Close()
                                End Sub)
@@ -263,6 +324,9 @@ Public Class DeviceTests
             Assert.DoesNotContain(d.Shown, Function(s) s.StartsWith("error"))
         End Using
         Assert.NotNull(charts)
+        ' Income (2000) stands four times as tall as Expenses (500), in the colour the code gives it.
+        Assert.InRange(ratio, 3.5, 4.5)
+        Assert.Equal(0, alpha)
         Assert.Equal({500D, 2000D}, calendar.Split("|"c).Select(Function(v) CDec(v)).ToArray())
         Assert.Equal(1, CInt(days.Split("|"c)(0)))
         Assert.Equal(0D, CDec(days.Split("|"c)(1)))
