@@ -144,6 +144,32 @@ Public Class Dialogs
         Return If(IO.File.Exists(record), IO.File.ReadAllText(record).Trim(), Nothing)
     End Function
 
+    ''' <summary>Queues a window message for a control, as the display delivers input.</summary>
+    Public Shared Sub Post(ByVal c As Control, ByVal message As Integer, ByVal wparam As Integer, ByVal lparam As Integer)
+        Dim xplat = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim msg = xplat.Assembly.GetType("System.Windows.Forms.Msg")
+        Dim postmessage = xplat.GetMethod("PostMessage", BindingFlags.Static Or BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        postmessage.Invoke(Nothing, {c.Handle, [Enum].ToObject(msg, message), New IntPtr(wparam), New IntPtr(lparam)})
+    End Sub
+
+    ''' <summary>A key press on the control, through the message queue.</summary>
+    Public Shared Sub Key(ByVal c As Control, ByVal k As Keys)
+        Post(c, &H100, k, 0)
+        Post(c, &H101, k, 0)
+        Pump(50)
+    End Sub
+
+    ''' <summary>A click (or double click) of the left or right button at a point of the control, through the message queue.</summary>
+    Public Shared Sub Mouse(ByVal c As Control, ByVal at As Point, Optional ByVal right As Boolean = False, Optional ByVal twice As Boolean = False)
+        Dim down = If(right, &H204, &H201)
+        Cursor.Position = c.PointToScreen(at)
+        Post(c, &H200, 0, at.Y << 16 Or at.X)
+        For Each message In If(twice, {down, down + 1, down + 2, down + 1}, {down, down + 1})
+            Post(c, message, If(message = down + 1, 0, If(right, 2, 1)), at.Y << 16 Or at.X)
+        Next
+        Pump(100)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         poll.Stop()
         poll.Dispose()

@@ -455,6 +455,7 @@ Partial Public Class Form1
 
                     If dgbills.Rows(drow.Index).Cells("billsid").Value = sender.Tag Then
                         drow.Selected = True
+                        BillsBindingSource.Position = drow.Index
 
                         Exit For
                     End If
@@ -470,6 +471,7 @@ Partial Public Class Form1
 
                     If dgincome.Rows(drow.Index).Cells("colincomeid").Value = sender.Tag Then
                         drow.Selected = True
+                        IncomeBindingSource.Position = drow.Index
 
                         Exit For
                     End If

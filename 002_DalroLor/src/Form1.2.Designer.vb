@@ -279,6 +279,8 @@ Partial Class Form1
         Me.dgbills.DefaultCellStyle = DataGridViewCellStyle25
         Me.dgbills.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgbills.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono edits a clicked cell despite EditProgrammatically; read-only, it does not.
+        Me.dgbills.ReadOnly = True
         Me.dgbills.GridColor = System.Drawing.Color.Silver
         Me.dgbills.Location = New System.Drawing.Point(0, 0)
         Me.dgbills.MultiSelect = False
@@ -769,6 +771,8 @@ Partial Class Form1
         Me.dgincome.DefaultCellStyle = DataGridViewCellStyle3
         Me.dgincome.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgincome.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono edits a clicked cell despite EditProgrammatically; read-only, it does not.
+        Me.dgincome.ReadOnly = True
         Me.dgincome.GridColor = System.Drawing.Color.Silver
         Me.dgincome.Location = New System.Drawing.Point(0, 0)
         Me.dgincome.MultiSelect = False
@@ -953,6 +957,8 @@ Partial Class Form1
         Me.dgshopping.DefaultCellStyle = DataGridViewCellStyle9
         Me.dgshopping.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgshopping.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono edits a clicked cell despite EditProgrammatically; read-only, it does not.
+        Me.dgshopping.ReadOnly = True
         Me.dgshopping.GridColor = System.Drawing.Color.Silver
         Me.dgshopping.Location = New System.Drawing.Point(0, 0)
         Me.dgshopping.MultiSelect = False

@@ -411,4 +411,17 @@ Partial Public Class Form1
         fltercontrols.Add(btnfilteroff)
     End Sub
 
+    ''' <summary>
+    ''' Mono opens the grid's row menu on a right-click of a column header, where Windows opens the
+    ''' header cell's menu: there the row menu gives way to the column menu.
+    ''' </summary>
+    Private Sub rowmenu_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles expensemenu.Opening, incomemmenu.Opening, shopmenu.Opening
+        Dim grid As DataGridView = CType(CType(sender, ContextMenuStrip).SourceControl, DataGridView)
+        Dim at As Point = grid.PointToClient(Cursor.Position)
+        Dim hit As DataGridView.HitTestInfo = grid.HitTest(at.X, at.Y)
+        If hit.Type = DataGridViewHitTestType.ColumnHeader Then
+            e.Cancel = True
+            grid.Columns(hit.ColumnIndex).HeaderCell.ContextMenuStrip.Show(grid, at)
+        End If
+    End Sub
 End Class

@@ -106,7 +106,7 @@ Partial Public Class Form1
                     Dim nextdate As Date = startdate
                     Dim x As Integer = 1
                     Dim enddate As New Date(mdate.Year, mdate.Month, lastdaysingmonth)
-                    If startdate.Month <= mdate.Month Then
+                    If startdate.Year < mdate.Year OrElse startdate.Month <= mdate.Month Then
                         Do Until origdate > enddate
                             If origdate.Year = mdate.Year Then
                                 If origdate.Month = mdate.Month Then

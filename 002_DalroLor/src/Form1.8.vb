@@ -638,6 +638,8 @@ Partial Public Class Form1
                 ' EndEdit commits the dialog's changes to the bound row before savechanges writes
                 ' them.
                 BillsBindingSource.EndEdit()
+                ' Mono's bindings show the saved values only once the list is reset.
+                BillsBindingSource.ResetBindings(False)
                 editmode = False
                 savechanges()
 
@@ -661,6 +663,7 @@ Partial Public Class Form1
             Dim bid As New incomeitem
             If bid.ShowDialog = Windows.Forms.DialogResult.OK Then
                 IncomeBindingSource.EndEdit()
+                IncomeBindingSource.ResetBindings(False)
                 savechanges()
 
 
@@ -678,6 +681,7 @@ Partial Public Class Form1
             Dim bid As New shopitem
             If bid.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ShoppingBindingSource.EndEdit()
+                ShoppingBindingSource.ResetBindings(False)
                 savechanges()
 
                 editmode = False

@@ -94,15 +94,13 @@ Public Class frmsettings
         Dim profl As New System.IO.FileInfo(loader.profiletoload)
         strprofile = profl.Name.Replace(profl.Extension, "")
 
-        ' showreg decides whether the dialog opens on the Register tab or the General tab. The page
-        ' is brought to front before it is selected: Mono reorders the tabs on BringToFront.
+        ' showreg decides whether the dialog opens on the Register tab or the General tab. Selecting
+        ' the tab shows its page; BringToFront would reorder Mono's tabs and show another page.
         If showreg = True Then
-            tbregister.BringToFront()
             tabs.SelectedTab = tbregister
             txregistername.Focus()
         Else
 
-            tbgeneral.BringToFront()
             tabs.SelectedTab = tbgeneral
             chshopdelete.Focus()
         End If

@@ -310,7 +310,7 @@ Public Class frmsync
         If RAPI.DeviceFileExists(devicefolder.Text & "\newdata") = False Then
             RAPI.CreateDeviceDirectory(devicefolder.Text & "\newdata")
         End If
-        RAPI.CopyFileToDevice(profiletoload, newdevicefile)
+        RAPI.CopyFileToDevice(profiletoload, newdevicefile, True)
         System.Threading.Thread.Sleep(2000)
         pbsync.Value = 10
     End Function

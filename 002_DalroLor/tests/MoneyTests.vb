@@ -129,6 +129,82 @@ Public Class MoneyTests
         Assert.Equal(0, f.Ds.Bills.Rows.Count)
     End Sub
 
+    ''' <summary>The middle of a grid cell, where a user clicks it.</summary>
+    Private Shared Function Cell(ByVal g As DataGridView, ByVal row As Integer, ByVal column As String) As Point
+        Dim r = g.GetCellDisplayRectangle(g.Columns(column).Index, row, False)
+        Return New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+    End Function
+
+    <Fact>
+    Public Sub NewWorksAfterEditCancelAndDelete()
+        Dim f = Program.Start()
+        Add(f.tsnewshopitm, Shopping("Milk", "2", 3), Shopping("Bread", "1.5", 1))
+        Dim g = f.dgshopping
+        Using d As New Dialogs(Sub(x) CType(x, shopitem).Button2.PerformClick(), Dialogs.Press("Yes"))
+            Dialogs.Mouse(g, Cell(g, 1, "shopitm"), True)
+            f.ToolStripMenuItem1.PerformClick()
+            Dialogs.Mouse(g, Cell(g, 1, "shopitm"), True)
+            f.ToolStripMenuItem2.PerformClick()
+        End Using
+        Add(f.btnnew, Shopping("Eggs", "1", 6))
+        Assert.Equal(2, f.Ds.Shopping.Rows.Count)
+        Assert.Contains("<Item>Eggs</Item>", File.ReadAllText(loader.profiletoload))
+    End Sub
+
+    <Fact>
+    Public Sub OneClickOnBoughtTogglesOneItem()
+        Dim f = Program.Start()
+        Add(f.tsnewshopitm, Shopping("Milk", "2", 3), Shopping("Bread", "1.5", 1))
+        Dim g = f.dgshopping
+        Dim first = CStr(g.Rows(0).Cells("shopitm").Value)
+        Dialogs.Mouse(g, Cell(g, 0, "shopbought"))
+        Dim bought = f.Ds.Shopping.Rows.Cast(Of DataRow)().Where(Function(r) CBool(r("Bought"))).Select(Function(r) CStr(r("Item")))
+        Assert.Equal({first}, bought.ToArray())
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(File.ReadAllText(loader.profiletoload), "<Bought>true</Bought>").Count)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingASelectedRowThenDeleteKeepsTheOtherNames()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"), Expense("Insurance", "80", "Bank", "Monthly"), Expense("Phone", "30", "Bank", "Monthly"))
+        Dim g = f.dgbills
+        Dim names = g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("billsname").Value)).ToList()
+        Dialogs.Mouse(g, Cell(g, 0, "billsname"))
+        Dialogs.Mouse(g, Cell(g, 0, "billsname"))
+        Using d As New Dialogs(Dialogs.Press("Yes"))
+            f.btndelete.PerformClick()
+        End Using
+        names.RemoveAt(0)
+        Assert.Equal(names.OrderBy(Function(n) n), f.Ds.Bills.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name"))).OrderBy(Function(n) n))
+    End Sub
+
+    <Fact>
+    Public Sub RightClickOnAHeaderOpensTheColumnMenu()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        Dim header = f.dgbills.GetCellDisplayRectangle(f.dgbills.Columns("billsname").Index, -1, False)
+        Dialogs.Mouse(f.dgbills, New Point(header.X + 5, header.Y + 5), True)
+        Assert.True(f.cmbillcolums.Visible)
+        Assert.False(f.expensemenu.Visible)
+        f.cmbillcolums.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DetailPanelShowsTheSavedValuesAtOnce()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Gas", "40", "Bank", "Weekly"), Expense("Rent", "500", "Bank", "Monthly"))
+        Using d As New Dialogs(Sub(x)
+                                   Dim b = CType(x, billitem)
+                                   Dialogs.Type(b.txbillamount, "510")
+                                   b.Button1.Focus()
+                                   b.Button1.PerformClick()
+                               End Sub)
+            f.btnedit.PerformClick()
+        End Using
+        Assert.Equal("Rent", f.lbbillname.Text)
+        Assert.Equal(510D, CDec(f.lbbillamount.Text))
+    End Sub
+
     <Fact>
     Public Sub FourthItemAsksToRegister()
         Dim f = Program.Start()

@@ -28,6 +28,9 @@ Public Class ScreenTests
     <Fact>
     Public Sub CalendarShowsItemsOnTheirDueDay()
         Dim f = StartWithItems()
+        Using d As New Dialogs(MoneyTests.Expense("Groceries", "80", "Card", "Weekly"))
+            f.tsnewexpense.PerformClick()
+        End Using
         Dialogs.Click(f.calendarlink)
         Assert.Equal("Calendar", f.lbshowing.Text)
         Dim texts = Dialogs.AllControls(f.calendarback).OfType(Of Label)().Select(Function(l) l.Text).ToList()
@@ -36,13 +39,29 @@ Public Class ScreenTests
         Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
         Dim today = Dialogs.AllControls(f.calendarback).OfType(Of Panel)().First(Function(p) CStr(p.Tag) = CStr(Date.Today.Day))
         GetType(Control).GetMethod("OnMouseDown", flags).Invoke(today, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-        Assert.Contains("500", f.sb1.Text)
+        Assert.Contains("580", f.sb1.Text)
         f.tsshowexpenses.PerformClick()
         Assert.DoesNotContain(Dialogs.AllControls(f.calendarback).OfType(Of Label)(), Function(l) l.Visible AndAlso l.Text.Contains("Rent"))
         f.tsshowexpenses.PerformClick()
+        ' Groceries, added last, is the current expense until Rent is opened from its day.
         Dim rent = Dialogs.AllControls(f.calendarback).OfType(Of Label)().First(Function(l) l.Text.Contains("Rent"))
-        GetType(Control).GetMethod("OnDoubleClick", flags).Invoke(rent, {EventArgs.Empty})
+        Dialogs.Mouse(rent, New Point(3, 3), twice:=True)
         Assert.Equal("Expenses", f.lbshowing.Text)
+        Assert.Equal("Rent", CType(f.BillsBindingSource.Current, DataRowView)("Name"))
+        Assert.Equal("Rent", f.lbbillname.Text)
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyItemsShowInTheNextYearsMonths()
+        Dim data As New ds()
+        data.Bills.Rows.Add("Rent", 500D, "Bank", "Cheque", "Monthly", "Rent", New Date(2026, 12, 1), New Date(2026, 12, 1), 500D, "", Now, "1:2:False")
+        Directory.CreateDirectory(Path.Combine(Program.Folder, "Data"))
+        data.WriteXml(Path.Combine(Program.Folder, "Data", "Data.ppb"))
+        Dim f = Program.Start()
+        Dialogs.Click(f.calendarlink)
+        f.DateTimePicker1.Value = New Date(2027, 2, 1)
+        Assert.Contains(Dialogs.AllControls(f.calendarback).OfType(Of Label)(), Function(l) l.Visible AndAlso l.Text.Contains("Rent"))
+        Assert.Equal(500D, CDec(f.getday(New Date(2027, 1, 15), Form1.lnth.month)(0)))
     End Sub
 
     <Fact>
@@ -201,7 +220,7 @@ Public Class ScreenTests
         Dim tab As String = Nothing
         Using d As New Dialogs(Sub(x)
                                    Dim s = CType(x, frmsettings)
-                                   tab = s.tabs.SelectedTab.Text
+                                   tab = s.tabs.SelectedTab.Text & "|" & s.tbregister.Visible & s.tbgeneral.Visible & "|" & String.Join(",", s.tabs.TabPages.Cast(Of TabPage)().Select(Function(p) p.Name))
                                    s.txregistername.Text = "Pat Tester"
                                    s.txregisterkey.Text = "00000"
                                    s.Cancel_Button.PerformClick()
@@ -209,7 +228,8 @@ Public Class ScreenTests
             f.tsregistered.PerformClick()
             Assert.Contains("Wrong key", d.Shown(1))
         End Using
-        Assert.Contains("Regist", tab)
+        ' The Register page is the one on screen, and the tabs keep their order.
+        Assert.Equal("Register|TrueFalse|tbgeneral,tbprofiles,tbsync,tbregister,tbabout", tab)
         Assert.False(StartUpTest.registered)
         Assert.Equal("Unregistered Version", f.tsregistered.Text)
     End Sub

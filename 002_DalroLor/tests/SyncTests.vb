@@ -51,6 +51,14 @@ Public Class SyncTests
                 f.tsnewexpense.PerformClick()
             End Using
         End If
+        SyncAgain(f)
+        Dim device = Registry.LocalMachine.OpenSubKey("Software\Minedex Power Budget")
+        Assert.NotNull(device.GetValue("lastSync_Data"))
+        Assert.NotNull(device.GetValue("modified_Data"))
+        Return f
+    End Function
+
+    Private Sub SyncAgain(ByVal f As Form1)
         Dim shown As String = Nothing
         Using d As New Dialogs(Sub(x)
                                    Dim s = CType(x, frmsync)
@@ -63,11 +71,7 @@ Public Class SyncTests
         End Using
         Assert.StartsWith("Sync Complete!", shown)
         Assert.Contains(Power_Budget.mainload.GetAppPath(), shown)
-        Dim device = Registry.LocalMachine.OpenSubKey("Software\Minedex Power Budget")
-        Assert.NotNull(device.GetValue("lastSync_Data"))
-        Assert.NotNull(device.GetValue("modified_Data"))
-        Return f
-    End Function
+    End Sub
 
     Private Function Names(ByVal data As DataSet) As String()
         Return data.Tables("Bills").Rows.Cast(Of DataRow)().Concat(data.Tables("Income").Rows.Cast(Of DataRow)()).Select(Function(r) CStr(r("Name"))).OrderBy(Function(n) n).ToArray()
@@ -89,6 +93,19 @@ Public Class SyncTests
         Dim f = Sync(0)
         Assert.Equal({"Desk rent", "Device pay"}, Names(f.Ds))
         Assert.Equal({"Desk rent", "Device pay"}, DeviceTakesOver())
+    End Sub
+
+    <Fact>
+    Public Sub SecondMergeReplacesTheCopyStillWaitingOnTheDevice()
+        StartDevice()
+        Dim f = Sync(0)
+        Using d As New Dialogs(MoneyTests.Expense("Desk phone", "30", "Bank", "Monthly"))
+            f.tsnewexpense.PerformClick()
+        End Using
+        Dialogs.Errors.Clear()
+        SyncAgain(f)
+        Assert.Empty(Dialogs.Errors)
+        Assert.Equal({"Desk phone", "Desk rent", "Device pay"}, DeviceTakesOver())
     End Sub
 
     <Fact>

@@ -48,14 +48,6 @@ Public Class Device
         Dialogs.Pump(50)
     End Sub
 
-    ''' <summary>Queues a key press for the control, as the display delivers one.</summary>
-    Public Shared Sub Press(ByVal c As Control, ByVal key As Keys)
-        Dim xplat = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
-        Dim msg = xplat.Assembly.GetType("System.Windows.Forms.Msg")
-        Dim post = xplat.GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
-        post.Invoke(Nothing, {c.Handle, [Enum].ToObject(msg, &H100), New IntPtr(key), IntPtr.Zero})
-    End Sub
-
     Public Shared Sub Pick(ByVal list As ListView, ByVal index As Integer)
         list.Items(index).Focused = True
         list.Items(index).Selected = True

@@ -312,7 +312,7 @@ Public Class DeviceTests
                                    ' Keys arrive at the focused date picker, as a key press does.
                                    c.DateTimePicker1.Focus()
                                    For Each key In {Keys.Right, Keys.Right, Keys.Left, Keys.Enter}
-                                       Device.Press(c.DateTimePicker1, key)
+                                       Dialogs.Key(c.DateTimePicker1, key)
                                    Next
                                    Dialogs.Pump()
                                    days = (c.DateTimePicker1.Value.Date - Today).Days & "|" & c.lbcalexpense.Text
