@@ -169,6 +169,8 @@ Partial Public Class Form1
                     dgshopping.Rows(e.RowIndex).Cells(colread).Value = True
                 End If
                 dgshopping.Rows(e.RowIndex).Cells("shoplastupdated").Value = Now
+                ' Committed first: under Mono the sort can't move a row that is still in edit.
+                ShoppingBindingSource.EndEdit()
                 dgshopping.Sort(dgshopping.Columns("shopbought"), System.ComponentModel.ListSortDirection.Ascending)
 
                 selectshopitem()

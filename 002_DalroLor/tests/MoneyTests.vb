@@ -153,13 +153,20 @@ Public Class MoneyTests
 
     <Fact>
     Public Sub OneClickOnBoughtTogglesOneItem()
+        Dim data As New ds()
+        data.Shopping.Rows.Add(False, "Milk", 3, "Market", "Groceries", 2D, "N/A", 6D, "", Now)
+        data.Shopping.Rows.Add(False, "Bread", 1, "Market", "Groceries", 1.5D, "N/A", 1.5D, "", Now)
+        Directory.CreateDirectory(Path.Combine(Program.Folder, "Data"))
+        data.WriteXml(Path.Combine(Program.Folder, "Data", "Data.ppb"))
         Dim f = Program.Start()
-        Add(f.tsnewshopitm, Shopping("Milk", "2", 3), Shopping("Bread", "1.5", 1))
+        Dialogs.Click(f.shoppinglink)
         Dim g = f.dgshopping
         Dim first = CStr(g.Rows(0).Cells("shopitm").Value)
         Dialogs.Mouse(g, Cell(g, 0, "shopbought"))
         Dim bought = f.Ds.Shopping.Rows.Cast(Of DataRow)().Where(Function(r) CBool(r("Bought"))).Select(Function(r) CStr(r("Item")))
         Assert.Equal({first}, bought.ToArray())
+        ' Unbought items sort first.
+        Assert.Equal(first, g.Rows(1).Cells("shopitm").Value)
         Assert.Equal(1, Text.RegularExpressions.Regex.Matches(File.ReadAllText(loader.profiletoload), "<Bought>true</Bought>").Count)
     End Sub
 
