@@ -93,18 +93,20 @@ Public Class MoneyTests
     <Fact>
     Public Sub EditExpenseKeepsTheChange()
         Dim f = Program.Start()
-        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        Add(f.tsnewexpense, Expense("Gas", "40", "Bank", "Weekly"), Expense("Rent", "500", "Bank", "Monthly"))
         Using d As New Dialogs(Sub(x)
                                    Dim b = CType(x, billitem)
                                    Dialogs.Type(b.txbillamount, "650")
                                    b.Button1.Focus()
                                    b.Button1.PerformClick()
                                End Sub)
-            f.dgbills.Rows(0).Selected = True
             f.btnedit.PerformClick()
         End Using
-        Assert.Equal(650D, CDec(f.Ds.Bills.Rows(0)("Amount")))
+        Assert.Equal(650D, CDec(f.Ds.Bills.Rows(1)("Amount")))
         Assert.Contains("<Amount>650.00</Amount>", File.ReadAllText(loader.profiletoload))
+        ' The detail panel shows the saved values at once.
+        Assert.Equal("Rent", f.lbbillname.Text)
+        Assert.Equal(650D, CDec(f.lbbillamount.Text))
     End Sub
 
     <Fact>
@@ -194,22 +196,6 @@ Public Class MoneyTests
         Assert.True(f.cmbillcolums.Visible)
         Assert.False(f.expensemenu.Visible)
         f.cmbillcolums.Close()
-    End Sub
-
-    <Fact>
-    Public Sub DetailPanelShowsTheSavedValuesAtOnce()
-        Dim f = Program.Start()
-        Add(f.tsnewexpense, Expense("Gas", "40", "Bank", "Weekly"), Expense("Rent", "500", "Bank", "Monthly"))
-        Using d As New Dialogs(Sub(x)
-                                   Dim b = CType(x, billitem)
-                                   Dialogs.Type(b.txbillamount, "510")
-                                   b.Button1.Focus()
-                                   b.Button1.PerformClick()
-                               End Sub)
-            f.btnedit.PerformClick()
-        End Using
-        Assert.Equal("Rent", f.lbbillname.Text)
-        Assert.Equal(510D, CDec(f.lbbillamount.Text))
     End Sub
 
     <Fact>
