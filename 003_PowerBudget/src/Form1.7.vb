@@ -17,7 +17,7 @@ Partial Public Class Form1
 
         sb1.Visible = False
 
-        ' Label positions come from the current form height, so layout is recomputed on every
+        ' Label positions come from the current client height, so layout is recomputed on every
         ' call. graphbottom is measured from these labels.
         lbexp.Top = Me.ClientSize.Height - (20 * vgaint)
         lbinc.Top = Me.ClientSize.Height - (20 * vgaint)

@@ -186,6 +186,8 @@ Public Class newexpense
         txbillname.DataBindings.Add(New Binding("Text", Form1.BillsBindingSource, "Name", True))
         ' Amount is shown as currency ("C2") and written back only when the box validates.
         txbillamount.DataBindings.Add(New Binding("Text", Form1.BillsBindingSource, "Amount", True, DataSourceUpdateMode.OnValidation, Nothing, "C2"))
+        ' Mono's binding does not read the currency text back, as Windows' does; CDec reads it.
+        AddHandler txbillamount.DataBindings("Text").Parse, Sub(o, ev) If IsNumeric(ev.Value) Then ev.Value = CDec(ev.Value)
         cbbillaccount.DataBindings.Add(New Binding("Text", Form1.BillsBindingSource, "Account", True))
         cbbillmethod.DataBindings.Add(New Binding("Text", Form1.BillsBindingSource, "Payment Method", True))
         cbbillfrequency.DataBindings.Add(New Binding("Text", Form1.BillsBindingSource, "Pattern", True))
@@ -305,12 +307,11 @@ Public Class newexpense
 
     End Sub
     ''' <summary>
-    ''' Writes into the edited row what Mono's bindings do not carry back: the currency amount, which
-    ''' they fail to parse, and the values set in code on labels and the hidden date picker.
+    ''' Writes into the edited row what Mono's bindings do not carry back: the values set in code on
+    ''' labels and the hidden date picker.
     ''' </summary>
     Private Sub writerow()
         Dim row As DataRowView = CType(Form1.BillsBindingSource.Current, DataRowView)
-        row("Amount") = CDec(txbillamount.Text)
         row("Monthly Amount") = CDec(lbmonthly.Text)
         row("advancedpattern") = lbadvancedpattern.Text
         row("last_updated") = dttoday.Value

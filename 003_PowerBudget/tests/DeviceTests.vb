@@ -70,18 +70,20 @@ Public Class DeviceTests
                                    Dim b = CType(x, newexpense)
                                    Dialogs.Type(b.txbillname, "Rent")
                                    Dialogs.Type(b.txbillamount, "280")
-                                   Dialogs.Type(b.cbbillaccount, "Bank")
                                    Dialogs.Type(b.cbbillmethod, "Cash")
                                    b.cbbillcategory.SelectedItem = "Rent"
                                    b.cbbillfrequency.SelectedItem = "Monthly"
                                    b.Close()
+                                   Dialogs.Type(b.cbbillaccount, "Bank")
+                                   b.Close()
                                    If b.Visible Then b.MenuItem1.PerformClick()
                                End Sub)
             Device.Menu(f, "Expense Item")
-            Assert.Equal(1, d.Shown.Count)
+            Assert.Equal(2, d.Shown.Count)
+            Assert.EndsWith("Enter an Expense Account", d.Shown(1))
         End Using
         Dim row = Assert.Single(f.Ds.Bills.Rows.Cast(Of DataRow)())
-        Assert.Equal({"Rent", "Bank", "Cash"}, {row("Name"), row("Account"), row("Payment Method")})
+        Assert.Equal({"Rent", "Bank", "Cash", 280D}, {row("Name"), row("Account"), row("Payment Method"), row("Amount")})
     End Sub
 
     ''' <summary>Clicks a list's column header and returns the names in the order then shown.</summary>
