@@ -13,6 +13,7 @@ Public Class Dialogs
     Private WithEvents poll As New Timer()
     ''' <summary>Title and text of every modal dialog seen, in order.</summary>
     Public ReadOnly Shown As New List(Of String)
+    Private failed As Exception
 
     ''' <summary>Exceptions that reached the message loop (Mono would otherwise end the program).</summary>
     Public Shared ReadOnly Errors As New List(Of Exception)
@@ -44,6 +45,9 @@ Public Class Dialogs
                                          reply(f)
                                      Catch ex As Exception
                                          Shown.Add("error: " & ex.ToString())
+                                         ' Closed, so that the job that opened it returns; Dispose then fails the test.
+                                         failed = ex
+                                         f.Close()
                                      End Try
                                  End Sub))
     End Sub
@@ -173,5 +177,6 @@ Public Class Dialogs
     Public Sub Dispose() Implements IDisposable.Dispose
         poll.Stop()
         poll.Dispose()
+        If failed IsNot Nothing Then Throw New Exception("A dialog's reply failed.", failed)
     End Sub
 End Class

@@ -39,6 +39,8 @@ Partial Public Class Form1
         SizeToFitToolStripMenuItem.Checked = False
         FillToolStripMenuItem.Checked = True
         dgshopping.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+        ' Mono fills the columns only when the grid is laid out again.
+        dgshopping.PerformLayout()
         ' After switching to Fill, the icon and bought columns are set back to their narrow
         ' widths.
         shopicon.Width = 20
@@ -130,6 +132,7 @@ Partial Public Class Form1
         tsbillfill.Checked = True
         ' The icon column is set back to its narrow width after switching to Fill.
         dgbills.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+        dgbills.PerformLayout()
         billsicon.Width = 18
     End Sub
 
@@ -144,6 +147,7 @@ Partial Public Class Form1
         tsincomefill.Checked = True
         ' The income icon column is set back to its narrow width after switching to Fill.
         dgincome.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+        dgincome.PerformLayout()
         imgincome.Width = 20
     End Sub
 
@@ -494,6 +498,21 @@ Partial Public Class Form1
     Private Sub dgshopping_UserDeletedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgshopping.UserDeletedRow
         Call updateshoppingdata()
         Call savechanges()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's grids remove the rows that the Delete key selects without raising UserDeletedRow, so
+    ''' there the key's release runs that event's refresh and save.
+    ''' </summary>
+    Private Sub grids_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgbills.KeyUp, dgincome.KeyUp, dgshopping.KeyUp
+        If e.KeyCode <> Keys.Delete OrElse Environment.OSVersion.Platform <> PlatformID.Unix Then Exit Sub
+        If sender Is dgbills Then
+            dgbills_UserDeletedRow(sender, Nothing)
+        ElseIf sender Is dgincome Then
+            dgincome_UserDeletedRow(sender, Nothing)
+        Else
+            dgshopping_UserDeletedRow(sender, Nothing)
+        End If
     End Sub
     ''' <summary>
     ''' Counts the ticked "shopbought" check boxes across all grid rows. An unticked box adds

@@ -411,6 +411,9 @@ Partial Public Class Form1
         fltercontrols.Add(btnfilteroff)
     End Sub
 
+    ''' <summary>The sortable column whose sort a right press on its header holds.</summary>
+    Dim heldcolumn As DataGridViewColumn
+
     ''' <summary>
     ''' Mono opens the grid's row menu on a right-click of a column header, where Windows opens the
     ''' header cell's menu: there the row menu gives way to the column menu.
@@ -423,5 +426,22 @@ Partial Public Class Form1
             e.Cancel = True
             grid.Columns(hit.ColumnIndex).HeaderCell.ContextMenuStrip.Show(grid, at)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Mono sorts on a click of a header with either button, Windows with the left one only: a
+    ''' right press on a sortable header holds the column's sort until the button is released.
+    ''' </summary>
+    Private Sub grids_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgbills.MouseDown, dgincome.MouseDown, dgshopping.MouseDown
+        Dim hit As DataGridView.HitTestInfo = CType(sender, DataGridView).HitTest(e.X, e.Y)
+        If e.Button <> MouseButtons.Right OrElse hit.Type <> DataGridViewHitTestType.ColumnHeader Then Exit Sub
+        heldcolumn = CType(sender, DataGridView).Columns(hit.ColumnIndex)
+        If heldcolumn.SortMode = DataGridViewColumnSortMode.Automatic Then heldcolumn.SortMode = DataGridViewColumnSortMode.Programmatic Else heldcolumn = Nothing
+    End Sub
+
+    Private Sub grids_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgbills.MouseUp, dgincome.MouseUp, dgshopping.MouseUp
+        If heldcolumn Is Nothing Then Exit Sub
+        heldcolumn.SortMode = DataGridViewColumnSortMode.Automatic
+        heldcolumn = Nothing
     End Sub
 End Class

@@ -74,7 +74,7 @@ Public Class shopitem
         Dim totalcost As Decimal
         ' Runs only after the price text has passed FormatCurrency. For example, quantity 3 at
         ' 2.50 gives 7.5.
-        totalcost = Convert.ToDouble(txshquantity.Value) * txshopprice.Text
+        totalcost = Convert.ToDouble(txshquantity.Text) * txshopprice.Text
         TotalCostTextBox.Text = totalcost
         loader.newitmcanceled = False
     End Sub

@@ -173,6 +173,56 @@ Public Class MoneyTests
     End Sub
 
     <Fact>
+    Public Sub ShoppingEditTotalsTheTypedQuantity()
+        Dim data As New ds()
+        data.Shopping.Rows.Add(False, "Milk", 2, "Market", "Groceries", 1.25D, "N/A", 2.5D, "", Now)
+        Directory.CreateDirectory(Path.Combine(Program.Folder, "Data"))
+        data.WriteXml(Path.Combine(Program.Folder, "Data", "Data.ppb"))
+        Dim f = Program.Start()
+        Dialogs.Click(f.shoppinglink)
+        Dim g = f.dgshopping
+        Using d As New Dialogs(Sub(x)
+                                   Dim b = CType(x, shopitem)
+                                   Dim box = b.txshquantity.Controls.OfType(Of TextBox)().First()
+                                   box.Focus()
+                                   box.SelectAll()
+                                   Dialogs.Post(box, &H102, AscW("5"c), 0)
+                                   Dialogs.Pump(50)
+                                   b.Button1.Focus()
+                                   b.Button1.PerformClick()
+                               End Sub)
+            Dialogs.Mouse(g, Cell(g, 0, "shopitm"), True)
+            f.ToolStripMenuItem1.PerformClick()
+        End Using
+        Dim row = f.Ds.Shopping.Rows(0)
+        Assert.Equal({5D, 6.25D}, {CDec(row("Quantity")), CDec(row("TotalCost"))})
+    End Sub
+
+    <Fact>
+    Public Sub TheDeleteKeyDeletesForGood()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"), Expense("Phone", "30", "Bank", "Monthly"))
+        Dim g = f.dgbills
+        Dialogs.Mouse(g, Cell(g, 0, "billsname"))
+        Dim name = CStr(g.Rows(0).Cells("billsname").Value)
+        Dialogs.Key(g, Keys.Delete)
+        Assert.Equal(1, f.Ds.Bills.Rows.Count)
+        Assert.DoesNotContain("<Name>" & name & "</Name>", File.ReadAllText(loader.profiletoload))
+        Assert.StartsWith("Total Bills: 1 ", f.sb1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub FillColumnsFillTheGridAtOnce()
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        Dim g = f.dgbills
+        f.tsbillsizetofit.PerformClick()
+        f.tsbillfill.PerformClick()
+        Dim used = g.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Sum(Function(c) c.Width)
+        Assert.InRange(used, g.ClientSize.Width - 30, g.ClientSize.Width)
+    End Sub
+
+    <Fact>
     Public Sub ClickingASelectedRowThenDeleteKeepsTheOtherNames()
         Dim f = Program.Start()
         Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"), Expense("Insurance", "80", "Bank", "Monthly"), Expense("Phone", "30", "Bank", "Monthly"))
@@ -188,14 +238,17 @@ Public Class MoneyTests
     End Sub
 
     <Fact>
-    Public Sub RightClickOnAHeaderOpensTheColumnMenu()
+    Public Sub RightClickOnAHeaderOpensTheColumnMenuWithoutSorting()
         Dim f = Program.Start()
-        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"), Expense("Insurance", "80", "Bank", "Monthly"), Expense("Phone", "30", "Bank", "Monthly"))
+        Dim names = Function() f.dgbills.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("billsname").Value)).ToArray()
+        Dim before = names()
         Dim header = f.dgbills.GetCellDisplayRectangle(f.dgbills.Columns("billsname").Index, -1, False)
         Dialogs.Mouse(f.dgbills, New Point(header.X + 5, header.Y + 5), True)
         Assert.True(f.cmbillcolums.Visible)
         Assert.False(f.expensemenu.Visible)
         f.cmbillcolums.Close()
+        Assert.Equal(before, names())
     End Sub
 
     <Fact>
