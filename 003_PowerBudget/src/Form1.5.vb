@@ -180,6 +180,8 @@ Partial Public Class Form1
             Else
                 Cursor.Current = Cursors.Default
                 Cursor.Hide()
+                ' Drops what the bindings have already written into the row.
+                BillsBindingSource.CancelEdit()
                 frmnewexpense.removebindings()
             End If
         End If

@@ -47,8 +47,6 @@ Public Class newexpense
 
             Return False
         Else
-            ' Any difference clears newitmcanceled as a side effect.
-            newitmcanceled = False
             Return True
         End If
     End Function

@@ -191,6 +191,28 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub CancelKeepsAnExpenseAsItWas()
+        Dim f = Device.Start()
+        Device.Menu(f, "Expenses")
+        Device.Pick(f.lvincbils, 0)
+        Using d As New Dialogs(Sub(x)
+                                   Dim b = CType(x, newexpense)
+                                   Dialogs.Type(b.txbillamount, "33")
+                                   b.txbillname.Focus()
+                                   b.MenuItem1.PerformClick()
+                               End Sub)
+            f.cmnedit.PerformClick()
+        End Using
+        Device.Menu(f, "Income")
+        Device.Pick(f.lvincbils, 0)
+        Using d As New Dialogs(Sub(x) CType(x, newincome).Close())
+            f.cmnedit.PerformClick()
+        End Using
+        Assert.Equal(500D, CDec(f.Ds.Bills.Rows(0)("Amount")))
+        Assert.Contains("<Amount>500", Saved())
+    End Sub
+
+    <Fact>
     Public Sub BoughtCheckAllUncheckAllAndDeleteChecked()
         Dim f = Device.Start()
         Device.Menu(f, "Shopping")
