@@ -39,12 +39,14 @@ Partial Public Class Form1
         SizeToFitToolStripMenuItem.Checked = False
         FillToolStripMenuItem.Checked = True
         dgshopping.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
-        ' Mono fills the columns only when the grid is laid out again.
-        dgshopping.PerformLayout()
         ' After switching to Fill, the icon and bought columns are set back to their narrow
         ' widths.
         shopicon.Width = 20
         shopbought.Width = 22
+        ' Windows turns the width set on a filled column into its fill weight; Mono keeps the weight
+        ' and fills the columns only when the grid is laid out again.
+        shopbought.FillWeight = shopicon.FillWeight * shopbought.Width / shopicon.Width
+        dgshopping.PerformLayout()
     End Sub
 
     Private Sub SizeToFitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SizeToFitToolStripMenuItem.Click

@@ -215,11 +215,15 @@ Public Class MoneyTests
     Public Sub FillColumnsFillTheGridAtOnce()
         Dim f = Program.Start()
         Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
-        Dim g = f.dgbills
-        f.tsbillsizetofit.PerformClick()
-        f.tsbillfill.PerformClick()
-        Dim used = g.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Sum(Function(c) c.Width)
-        Assert.InRange(used, g.ClientSize.Width - 30, g.ClientSize.Width)
+        Add(f.tsnewshopitm, Shopping("Milk", "2", 3))
+        For Each grid In {Tuple.Create(f.dgbills, f.tsbillsizetofit, f.tsbillfill), Tuple.Create(f.dgshopping, f.SizeToFitToolStripMenuItem, f.FillToolStripMenuItem)}
+            Dim g = grid.Item1
+            grid.Item2.PerformClick()
+            grid.Item3.PerformClick()
+            Dim used = g.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Sum(Function(c) c.Width)
+            Assert.InRange(used, g.ClientSize.Width - 10, g.ClientSize.Width)
+        Next
+        Assert.All(New DataGridViewColumn() {f.billsicon, f.shopicon, f.shopbought}, Sub(c) Assert.InRange(c.Width, 18, 25))
     End Sub
 
     <Fact>
