@@ -19,7 +19,7 @@ Partial Public Class Form1
             Dim sbexpenses As New Text.StringBuilder
             Dim sincome As New Text.StringBuilder
             ' Every child of the panel must be a Label, or the loop cast throws. The Catch then
-            ' swallows it and the status bar is not updated.
+            ' shows the error in the status bar.
             For Each lbl As Label In pnl.Controls
                 ' Labels coloured SteelBlue, or matching the panel background, are skipped. Only
                 ' the remaining labels are matched by Tag against a grid id.
@@ -38,7 +38,7 @@ Partial Public Class Form1
                                 sbexpenses.Append(vbNewLine & dgbills.Rows(drow.Index).Cells("billsname").Value & " " & FormatCurrency(dgbills.Rows(drow.Index).Cells("billsamount").Value).ToString)
                                 currentbills += 1
                                 ' The amount cell is converted implicitly. An empty or non-numeric
-                                ' cell throws, and the exception is swallowed below.
+                                ' cell throws, and the status bar shows the error.
                                 totalexpenses += dgbills.Rows(drow.Index).Cells("billsamount").Value
                                 Exit For
                             End If
@@ -66,6 +66,7 @@ Partial Public Class Form1
             sb1.Text += "  |  "
             sb1.Text += "Total Expenses: " & FormatCurrency(totalexpenses)
         Catch ex As Exception
+            sb1.Text = currentcalday.ToLongDateString & ": " & ex.Message
 
         End Try
     End Sub
@@ -403,8 +404,8 @@ Partial Public Class Form1
                 TreeView1.HideSelection = False
 
                 TreeView1.SelectedNode = ctn
+                Exit Sub
             End If
-            Exit Sub
         Next
 
     End Sub
