@@ -167,6 +167,7 @@ Partial Public Class Form1
         Dim myRect As Rectangle = New Rectangle(0, 0, mycontrol.Width / 2, mycontrol.Height)
         backBrus = New LinearGradientBrush(myRect, darkercolor, lightercolor, LinearGradientMode.Horizontal)
         g.FillRectangle(backBrus, myRect)
+        backBrus.Dispose()
 
         Dim myRect2 As Rectangle = New Rectangle(mycontrol.Width / 2, 0, CInt(mycontrol.Width / 2), mycontrol.Height)
         ' This brush is sized from myRect but fills myRect2. Its default Tile wrap mode restarts
@@ -174,12 +175,15 @@ Partial Public Class Form1
         ' second half starts light at its left edge and ends dark.
         Dim backbrus2 As LinearGradientBrush = New LinearGradientBrush(myRect, lightercolor, darkercolor, LinearGradientMode.Horizontal)
         g.FillRectangle(backbrus2, myRect2)
+        backbrus2.Dispose()
 
 
         ' Controls 15 px tall or less get the gradient without text.
         If mycontrol.Height > 15 Then
 
-            g.DrawString(texttowrite, mycontrol.Font, New System.Drawing.SolidBrush(textcolor), textlocation.X, textlocation.Y)
+            Using textBrush As New System.Drawing.SolidBrush(textcolor)
+                g.DrawString(texttowrite, mycontrol.Font, textBrush, textlocation.X, textlocation.Y)
+            End Using
         Else
 
         End If
@@ -248,12 +252,14 @@ Partial Public Class Form1
         Dim myRect As Rectangle = New Rectangle(0, 0, mycontrol.Width, (mycontrol.Height / 2))
         backBrus = New LinearGradientBrush(myRect, darkercolor, lightercolor, LinearGradientMode.Vertical)
         g.FillRectangle(backBrus, myRect)
+        backBrus.Dispose()
 
         Dim myRect2 As Rectangle = New Rectangle(0, mycontrol.Height / 2, mycontrol.Width, mycontrol.Height / 2)
         ' Sized from the top half like gradientcontroly's second brush. The tiled gradient
         ' restarts at Height / 2, light first.
         Dim backbrus2 As LinearGradientBrush = New LinearGradientBrush(myRect, lightercolor, darkercolor, LinearGradientMode.Vertical)
         g.FillRectangle(backbrus2, myRect2)
+        backbrus2.Dispose()
 
         ' Text is always drawn in white at (2, 0), whatever the control's height.
         g.DrawString(mycontrol.Text, mycontrol.Font, Brushes.White, 2, 0)
@@ -265,7 +271,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub selectoverviewreport()
         For Each node As TreeNode In TreeView1.Nodes
-            If node.Text = "Outlook" Then
+            If node.Text = "Income vs Expenses" Then
 
                 ' Set before SelectedNode so code reacting to the selection already sees the
                 ' charts view.
@@ -348,6 +354,7 @@ Partial Public Class Form1
     Private Sub syncbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles syncbutton.Click
         If rapiinstalled = False Then
             MsgBox("No Device connected")
+            Exit Sub
         End If
         Dim theapidll As New RAPI
         ' Connection errors are discarded and the sync dialog still opens.
@@ -366,6 +373,7 @@ Partial Public Class Form1
         datachanged = False
         Dim mysync As New frmsync
         mysync.ShowDialog()
+        theapidll.Disconnect()
         If datachanged Then
             loaddata()
         End If
@@ -412,7 +420,7 @@ Partial Public Class Form1
                 loaddata()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -433,11 +441,11 @@ Partial Public Class Form1
                 loaddata()
             End If
 
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
             lbex.ResumeLayout()
             lbin.ResumeLayout()
-
-        Catch ex As Exception
-
         End Try
 
 

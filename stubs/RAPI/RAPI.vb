@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Microsoft.Win32
 ' Stand-in for OpenNETCF.Desktop.Communication (RAPI: a Pocket PC reached through ActiveSync),
-' which no package registry serves. The device is not rebuilt: this one is always connected, and its
+' which no package registry serves. The device is not rebuilt: this one is always present, and its
 ' file system and registry are this machine's, so a device path is the same path here and the
 ' device's HKEY_LOCAL_MACHINE is this machine's, where the device program writes when it runs here.
 
@@ -12,11 +12,18 @@ Public Class RAPI
         End Get
     End Property
 
+    Private mconnected As Boolean
+
     ''' <summary>Records what ActiveSync records on connecting: the kind of device.</summary>
     Public Sub Connect()
+        mconnected = True
         Dim k As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows CE Services")
         k.SetValue("DeviceType", "PocketPC")
         k.Close()
+    End Sub
+
+    Public Sub Disconnect()
+        mconnected = False
     End Sub
 
     Public Function DeviceFileExists(ByVal remoteFileName As String) As Boolean
