@@ -33,10 +33,12 @@ Partial Public Class Form1
             Try
 
 
-                ' A profile that fails to parse is ignored, and the grids bind to the empty schema
-                ' tables.
+                ' When a profile with content fails to parse, unabletoloadprofile is set, and the
+                ' grids bind to the empty schema tables. A new profile's file is empty.
                 Ds.ReadXml(profiletoload)
             Catch ex As Exception
+
+                unabletoloadprofile = New FileInfo(profiletoload).Length > 0
 
             End Try
 
@@ -134,8 +136,8 @@ Partial Public Class Form1
             Dim fi As New FileInfo(fullstring)
 
 
-            ' Replace removes every occurrence of the extension text, not just the one at the end.
-            Dim justthefilename As String = fi.Name.Replace(fi.Extension, "")
+            ' Only the extension at the end of the name is removed.
+            Dim justthefilename As String = Path.GetFileNameWithoutExtension(fi.Name)
 
 
 
@@ -362,12 +364,19 @@ Partial Public Class Form1
 
         End If
 
+        ' A profile that could not be loaded is not overwritten.
+        If unabletoloadprofile Then
+            Return False
+        End If
+
         ' Writes the whole dataset and replaces the file's previous contents.
         Dim writer As New StreamWriter(profiletoload)
 
         Ds.WriteXml(writer)
 
         writer.Close()
+
+        Return True
 
     End Function
 
