@@ -180,7 +180,7 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
 
@@ -229,7 +229,7 @@ Partial Public Class Form1
         celwid = MaxWidth
         tnew = MaxHt
         Dim intMaxValue As Integer = 0
-        Dim g As System.Drawing.Graphics
+        Dim g As System.Drawing.Graphics = Nothing
 
         Try
 
@@ -244,7 +244,8 @@ Partial Public Class Form1
             ' Gap added between bars when SpaceRequired is set: one bar's share of height per gap,
             ' minus one bar. With MaxHt 200 and 4 items, bht is 50 and this is 200 / 3 - 50,
             ' stored as 17.
-            Dim inew As Integer = tnew / (intItemCount - 1) - bht
+            Dim inew As Integer = 0
+            If intItemCount > 1 Then inew = tnew / (intItemCount - 1) - bht
 
             'find the maximum value in the hash table
             If objEnum IsNot Nothing Then
@@ -257,7 +258,8 @@ Partial Public Class Form1
             'find the width (in pixels) that will represent ONE
             'unit of the value to be represented in the graph
             'this is done by dividing the pixel width by the maximum value
-            Dim MaxW As Object = CInt(celwid / intMaxValue)
+            Dim MaxW As Object = 0
+            If intMaxValue > 0 Then MaxW = CInt(celwid / intMaxValue)
 
             Dim X1 As Integer
             If objEnum IsNot Nothing Then
@@ -280,9 +282,13 @@ Partial Public Class Form1
                     g.DrawRectangle(System.Drawing.Pens.Black, New System.Drawing.Rectangle(lX, lY, CInt(MaxW * objEnum.Value), CInt(bht)))
 
                     'fill the bar
-                    g.FillRectangle(New System.Drawing.SolidBrush(CharColors(X1)), New System.Drawing.Rectangle(CInt(lX), CInt(lY), CInt(MaxW * objEnum.Value), CInt(bht)))
+                    Using barBrush As New System.Drawing.SolidBrush(CharColors(X1))
+                        g.FillRectangle(barBrush, New System.Drawing.Rectangle(CInt(lX), CInt(lY), CInt(MaxW * objEnum.Value), CInt(bht)))
+                    End Using
                     Dim xs As String = "   " & objEnum.Key & ", " & FormatCurrency(objEnum.Value)
-                    g.DrawString(xs, New System.Drawing.Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point), Brushes.Black, CSng(lX + (MaxW * objEnum.Value)), CSng(lY))
+                    Using barFont As New System.Drawing.Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
+                        g.DrawString(xs, barFont, Brushes.Black, CSng(lX + (MaxW * objEnum.Value)), CSng(lY))
+                    End Using
 
                     ' Bars take colors from index 1, so the first bar is AliceBlue and the next
                     ' Navy, wrapping back to 1 after index 22.
@@ -298,6 +304,8 @@ Partial Public Class Form1
             End If
         Catch ex As Exception
             Throw (ex)
+        Finally
+            If g IsNot Nothing Then g.Dispose()
         End Try
     End Sub
     Private Function MonthList() As String
@@ -432,8 +440,10 @@ Partial Public Class Form1
         If gV < 0 Then gV = 0
         If bV < 0 Then bV = 0
       
-        ' There is no upper clamp, so input channels above 235 exceed 255 and Color.FromArgb
-        ' throws.
+        If rV > 255 Then rV = 255
+        If gV > 255 Then gV = 255
+        If bV > 255 Then bV = 255
+        ' Channels are clamped at 255, so input channels above 235 give 255.
         Dim col1 As Color = Color.FromArgb(rV, gV, bV)
 
         Return col1
@@ -530,9 +540,11 @@ Partial Public Class Form1
         ' Draw the pie sectors.
         Dim color_num As Integer = 0
         For i As Integer = 0 To angles.Length - 2
-            gr.FillPie(New SolidBrush(colors(color_num)), _
-                margin, margin, 2 * radius, 2 * radius, _
-                angles(i), angles(i + 1) - angles(i))
+            Using sectorBrush As New SolidBrush(colors(color_num))
+                gr.FillPie(sectorBrush, _
+                    margin, margin, 2 * radius, 2 * radius, _
+                    angles(i), angles(i + 1) - angles(i))
+            End Using
             gr.DrawPie(Pens.Black, margin, margin, 2 * radius, 2 * radius, _
                 angles(i), angles(i + 1) - angles(i))
             ' Colors repeat when there are more values than colors.
@@ -590,10 +602,10 @@ Partial Public Class Form1
     End Sub
     Sub loadsettings()
         Try
-            ' CreateSubKey under LocalMachine opens or creates the key with write access, which
-            ' usually needs administrator rights. Any failure shows a message and leaves the
+            ' The key under LocalMachine is opened read-only; CreateSubKey, which usually needs
+            ' administrator rights, runs only when the key is missing. Any failure shows a message and leaves the
             ' remaining settings at their current values.
-            Dim skey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\Minedex Design\Power Budget")
+            Dim skey As RegistryKey = If(Registry.LocalMachine.OpenSubKey("Software\Minedex Design\Power Budget"), Registry.LocalMachine.CreateSubKey("Software\Minedex Design\Power Budget"))
 
             ' Each missing value falls back to the current loader field, except EnableSync, which
             ' falls back to False.
