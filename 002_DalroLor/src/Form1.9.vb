@@ -144,6 +144,7 @@ Partial Public Class Form1
         selectshopitem()
         currentshowing = showing.shoppinggrid
         updateshoppingdata()
+        lbshowing.Text = "Shopping"
         hidepanels(windowpanel.shopping)
         dgshopping.BringToFront()
         pnaddshopitm.BringToFront()
