@@ -279,7 +279,11 @@ Public Class billitem
                     End If
                 End If
                 lbadvancedpattern.Text = cbbillfrequency.Tag
-                lbmonthly.Text = CStr(Form1.getmonthlyamount(CDec(txbillamount.Text), CStr(cbbillfrequency.Tag)))
+                Try
+                    lbmonthly.Text = CStr(Form1.getmonthlyamount(CDec(txbillamount.Text), CStr(cbbillfrequency.Tag)))
+                Catch ex As Exception
+                    ' An empty or invalid amount leaves the monthly label as is; checkforerrors reports it.
+                End Try
             End If
         End If
     End Sub
