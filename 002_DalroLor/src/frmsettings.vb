@@ -154,10 +154,15 @@ Public Class frmsettings
             Try
                 ' Copies the cab into the device's Temp folder, where wceload is then pointed.
                 ' True allows an existing copy to be overwritten.
+                RAPI.Connect()
                 RAPI.CopyFileToDevice(strPCLogFile, strDeviceLogFile, True)
                 RAPI.CreateProcess("\Windows\wceload.exe", strDeviceLogFile)
             Catch ex As Exception
                 MsgBox("Error installing 'Pocket Power Budget'")
+            Finally
+                If RAPI.Connected Then
+                    RAPI.Disconnect()
+                End If
             End Try
 
         Else

@@ -14,6 +14,12 @@ Public Class RAPI
 
     Private mconnected As Boolean
 
+    Public ReadOnly Property Connected As Boolean
+        Get
+            Return mconnected
+        End Get
+    End Property
+
     ''' <summary>Records what ActiveSync records on connecting: the kind of device.</summary>
     Public Sub Connect()
         mconnected = True
