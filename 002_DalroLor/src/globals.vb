@@ -356,7 +356,7 @@ Public Module StartUpTest
 
     Public Function GetAppPath() As String
         Dim Temp As String
-        Temp = System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase
+        Temp = New System.Uri(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase).LocalPath
 
         Return System.IO.Path.GetDirectoryName(Temp) & "\"
     End Function
