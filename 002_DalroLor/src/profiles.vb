@@ -3,6 +3,7 @@ Public Class profiles
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Dim lvwitem As ListViewItem = ListView1.FocusedItem
+        Dim oldprofileload As String = profiletoload
         profiletoload = lvwitem.Tag
 
         Try
@@ -14,7 +15,8 @@ Public Class profiles
 
 
             Else
-                MsgBox("Error loading the profile " + "'" + ListView1.FocusedItem.ToString() + "'")
+                profiletoload = oldprofileload
+                MsgBox("Error loading the profile " + "'" + ListView1.FocusedItem.Text + "'")
 
             End If
 
