@@ -14,6 +14,7 @@ Partial Public Class Form1
         If Not File.Exists(GetAppPath() & "Data.xsd") Then
             MsgBox("Error loading data tables")
             Application.Exit()
+            Exit Sub
         End If
         ' The schema is read before the data so that columns take their declared types rather than
         ' types inferred from the XML.
@@ -107,7 +108,9 @@ Partial Public Class Form1
 
         ' The resource name is the root namespace plus the file name. If it does not match, the
         ' stream is Nothing and the Bitmap constructor throws.
+        Dim oldheader As Image = pbheaderr.Image
         pbheaderr.Image = New Bitmap([Assembly].GetExecutingAssembly().GetManifestResourceStream("Power_Budget.picincome.jpg"))
+        If oldheader IsNot Nothing Then oldheader.Dispose()
         pbheaderr.Refresh()
         sb1.Visible = True
 
@@ -388,7 +391,7 @@ Partial Public Class Form1
         If mainload.advancedview = False Then
 
             setbasicview()
-            If (BillsBindingSource.List.Count * 20) + 2 < lvdisplay.Height / vgaint Then
+            If (BillsBindingSource.List.Count * 20) + 2 < lvincbils.Height / vgaint Then
                 itmname.Width = lvincbils.Width - (itmicon.Width + itmamount.Width) - 3
             Else
                 itmname.Width = lvincbils.Width - (itmicon.Width + itmamount.Width) - 16 * vgaint
@@ -563,7 +566,7 @@ Partial Public Class Form1
             Return (repeatamount) / 12
         ElseIf stpattern(1) = repeattype.months Then
             Dim monthinloop As Integer = 12
-            Dim repeatinterval As Integer = monthinloop / stpattern(0)
+            Dim repeatinterval As Decimal = monthinloop / stpattern(0)
 
             Dim repeatamount As Decimal = amount * repeatinterval
             Return (repeatamount) / 12
