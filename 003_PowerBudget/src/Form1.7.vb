@@ -150,7 +150,9 @@ Partial Public Class Form1
             loaddata()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+        Finally
+            pf.Dispose()
         End Try
 
     End Sub
@@ -255,6 +257,7 @@ Partial Public Class Form1
         newform.ShowDialog()
 
         activepanel = Nothing
+        newform.Dispose()
 
         ' The cursor is reset and hidden again once the dialog closes.
         Cursor.Current = Cursors.Default
@@ -356,6 +359,7 @@ Partial Public Class Form1
         showcal.ShowDialog()
 
         activepanel = Nothing
+        showcal.Dispose()
 
         Refresh()
 
