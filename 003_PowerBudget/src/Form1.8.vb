@@ -80,14 +80,16 @@ Partial Public Class Form1
         Dim g As Graphics = e.Graphics
 
         ' The overview has no title, so nothing is drawn for it.
-        Select Case currentshowing
-            Case showing.billgrid
-                g.DrawString("Expenses", lbinc.Font, New SolidBrush(Color.White), 4, 5)
-            Case showing.incomegrid
-                g.DrawString("Income", lbinc.Font, New SolidBrush(Color.White), 4, 5)
-            Case showing.shoppinggrid
-                g.DrawString("Shopping", lbinc.Font, New SolidBrush(Color.White), 4, 5)
-        End Select
+        Using whitebrush As New SolidBrush(Color.White)
+            Select Case currentshowing
+                Case showing.billgrid
+                    g.DrawString("Expenses", lbinc.Font, whitebrush, 4, 5)
+                Case showing.incomegrid
+                    g.DrawString("Income", lbinc.Font, whitebrush, 4, 5)
+                Case showing.shoppinggrid
+                    g.DrawString("Shopping", lbinc.Font, whitebrush, 4, 5)
+            End Select
+        End Using
 
     End Sub
 
@@ -156,7 +158,9 @@ Partial Public Class Form1
         Dim g As Graphics = e.Graphics
 
         ' Draws a rule under lbinc that runs from its left edge to the right edge of lbexp.
-        g.DrawLine(New System.Drawing.Pen(Color.Black), lbinc.Left, lbinc.Bottom, lbexp.Right, lbinc.Bottom)
+        Using blackpen As New System.Drawing.Pen(Color.Black)
+            g.DrawLine(blackpen, lbinc.Left, lbinc.Bottom, lbexp.Right, lbinc.Bottom)
+        End Using
 
     End Sub
 #End Region
@@ -713,7 +717,7 @@ Partial Public Class Form1
 
             Me.lvincbils.EndUpdate()
         Catch ex As Exception
-
+            Me.lvincbils.EndUpdate()
         End Try
 
     End Sub
