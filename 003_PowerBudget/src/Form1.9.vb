@@ -148,8 +148,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub sb1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles sb1.TextChanged
-        If sb1.Text.Length > CInt(sb1.Width * (6.5 * vgaint)) Then
-            sb1.Text = mainload.showelipse(sb1.Text.Length, sb1.Width * (6.5 * vgaint))
+        If sb1.Text.Length > CInt(sb1.Width / (6.5 * vgaint)) Then
+            sb1.Text = mainload.showelipse(sb1.Text, sb1.Width / (6.5 * vgaint))
         End If
     End Sub
 
