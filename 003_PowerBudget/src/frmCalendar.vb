@@ -122,7 +122,7 @@ endloop:
     ''' <summary>
     ''' Looks up the entry by ID and returns the dates it falls due within the month of mdate.
     ''' patternstring(0) is the repeat interval, (1) selects the case below, and (2) = "TRUE" asks
-    ''' for weekend handling. On any exception it shows a message and returns Nothing.
+    ''' for weekend handling. On any exception it shows a message and returns an empty list.
     ''' </summary>
     Public Function getmonthpaydates(ByVal income As Boolean, ByVal id As Integer, ByVal mdate As Date) As ArrayList
         Try
@@ -266,7 +266,7 @@ endloop:
 
                         End While
                     Else
-                        If sdate.Month = mdate.Month Then
+                        If sdate.Year = mdate.Year And sdate.Month = mdate.Month Then
                             If UCase(patternstring(2)) = "TRUE" Then
                                 If calstart1.DayOfWeek <> System.DayOfWeek.Sunday And calstart1.DayOfWeek <> System.DayOfWeek.Saturday Then
                                     paydates.Add(calstart1)
@@ -301,8 +301,8 @@ endloop:
 
                         While calstart <= final
                             If calstart.Year = mdate.Year And calstart.Month = mdate.Month Then
-                                ' Unlike the monthly case, a weekend date always moves back to
-                                ' Friday (Saturday −1, Sunday −2), even on the 1st or 2nd.
+                                ' A weekend date moves back to Friday (Saturday −1, Sunday −2),
+                                ' unless that would leave the month; then it moves forward to Monday.
                                 If UCase(patternstring(2)) = "TRUE" Then
                                     If calstart.DayOfWeek <> System.DayOfWeek.Sunday And calstart.DayOfWeek <> System.DayOfWeek.Saturday Then
                                         paydates.Add(calstart)
@@ -316,6 +316,16 @@ endloop:
                                                 Dim tspan As New TimeSpan(1, 0, 0, 0)
                                                 tdate = calstart.Subtract(tspan)
                                         End Select
+                                        If tdate.Month <> calstart.Month Then
+                                            ' On the 1st or 2nd, a weekend date moves forward to
+                                            ' Monday instead, so it stays in the month.
+                                            Select Case calstart.DayOfWeek
+                                                Case System.DayOfWeek.Sunday
+                                                    tdate = calstart.AddDays(1)
+                                                Case System.DayOfWeek.Saturday
+                                                    tdate = calstart.AddDays(2)
+                                            End Select
+                                        End If
                                         paydates.Add(tdate)
 
                                     End If
@@ -344,6 +354,7 @@ endloop:
                                             Dim tspan As New TimeSpan(1, 0, 0, 0)
                                             tdate = sdate.Subtract(tspan)
                                     End Select
+                                    If tdate.Month <> sdate.Month Then tdate = sdate.AddDays(If(sdate.DayOfWeek = System.DayOfWeek.Sunday, 1, 2))
                                     paydates.Add(tdate)
 
                                 End If
@@ -357,6 +368,7 @@ endloop:
             Return paydates
         Catch ex As Exception
             MsgBox("Error loading calendar days")
+            Return New ArrayList
         End Try
     End Function
 
@@ -500,7 +512,9 @@ endloop:
         g = e.Graphics
 
         ' The title text is drawn over the stretched header image with the font of Form1.lbinc.
-        g.DrawString("Calendar", Form1.lbinc.Font, New Drawing.SolidBrush(Drawing.Color.White), 4, 5)
+        Using br As New Drawing.SolidBrush(Drawing.Color.White)
+            g.DrawString("Calendar", Form1.lbinc.Font, br, 4, 5)
+        End Using
 
     End Sub
 
