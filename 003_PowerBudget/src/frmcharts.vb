@@ -217,9 +217,9 @@ nextitm:
             Array.Reverse(Amt)
             Array.Reverse(Itm)
 
-            ' Everything past the eight largest goes into "Other". AmtTotal is an Integer, so each
-            ' addition rounds to whole units: 12.40 + 3.70 gives 12, then 16.
-            Dim AmtTotal As Integer = 0
+            ' Everything past the eight largest goes into "Other". AmtTotal is a Decimal, so the
+            ' cents of each amount are kept.
+            Dim AmtTotal As Decimal = 0
             For i = 0 To Amt.Length - 1
                 If i > 7 Then
                     AmtTotal += Amt(i)
@@ -264,10 +264,12 @@ nextitm:
 
             If dtIncome.Rows.Count < 1 Then
                 DrawemptyChart(vbCrLf & vbCrLf & vbCrLf & "        No Income items")
+                incomevsexpense = True
                 Exit Sub
             End If
             If dtBills.Rows.Count < 1 Then
                 DrawemptyChart(vbCrLf & vbCrLf & vbCrLf & "        No Expense items")
+                incomevsexpense = True
                 Exit Sub
             End If
             Dim chartitmcount As Integer = 0
@@ -310,6 +312,7 @@ nextitm:
     End Sub
 
     Private Sub DrawemptyChart(ByVal title As String)
+        incomevsexpense = False
         mcharttype = title
         Try
             ' The shared popup is taken out first, so the loop below that disposes every
@@ -320,8 +323,11 @@ nextitm:
         ' The bars about to be disposed can no longer be the keyboard selection.
         resetlastclick()
         Dim p As PictureBox
-        For Each p In pncharts.Controls
+        For i As Integer = pncharts.Controls.Count - 1 To 0 Step -1
+            p = CType(pncharts.Controls(i), PictureBox)
+            Dim oldimage As Image = p.Image
             p.Dispose()
+            If p.Tag Is Nothing AndAlso Not oldimage Is Nothing Then oldimage.Dispose()
         Next
         Dim pbox As New System.Windows.Forms.PictureBox
         pncharts.Controls.Add(pbox)
@@ -332,7 +338,12 @@ nextitm:
         Dim thigh As Integer = 165 * vgaint
         Dim grfx As Graphics = Graphics.FromImage(bmp)
         grfx.Clear(Color.Snow)
-        grfx.DrawString(title, New Font("Tahoma", 10, FontStyle.Bold), New SolidBrush(Color.Black), 3, 3)
+        Dim titlefont As New Font("Tahoma", 10, FontStyle.Bold)
+        Dim textbrush As New SolidBrush(Color.Black)
+        grfx.DrawString(title, titlefont, textbrush, 3, 3)
+        titlefont.Dispose()
+        textbrush.Dispose()
+        grfx.Dispose()
         pbox.Image = bmp
     End Sub
 
@@ -346,8 +357,11 @@ nextitm:
         resetlastclick()
         Dim p As PictureBox
 
-        For Each p In pncharts.Controls
+        For i As Integer = pncharts.Controls.Count - 1 To 0 Step -1
+            p = CType(pncharts.Controls(i), PictureBox)
+            Dim oldimage As Image = p.Image
             p.Dispose()
+            If p.Tag Is Nothing AndAlso Not oldimage Is Nothing Then oldimage.Dispose()
         Next
         Dim pbox As New System.Windows.Forms.PictureBox
         pncharts.Controls.Add(pbox)
@@ -375,19 +389,25 @@ nextitm:
         End If
 
         Dim bmp As New Bitmap(pbox.Width, pbox.Height)
-        Dim highestPoint As Integer = 0
+        Dim highestPoint As Decimal = 0
         Dim thigh As Integer = 165 * vgaint
         Dim grfx As Graphics = Graphics.FromImage(bmp)
         grfx.Clear(Color.Snow)
-        grfx.DrawString(title, New Font("Tahoma", 10, FontStyle.Bold), New SolidBrush(Color.Black), 3, 3)
+        Dim titlefont As New Font("Tahoma", 10, FontStyle.Bold)
+        Dim itmfont As New Font("Tahoma", 8, FontStyle.Regular)
+        Dim textbrush As New SolidBrush(Color.Black)
+        Dim outlinepen As New Pen(Color.Black)
+        grfx.DrawString(title, titlefont, textbrush, 3, 3)
         Dim ptitmstart As Point = New Point(Me.Width - (95 * vgaint), 10 * vgaint)
         Dim ptitm As New Point(Me.Width - (75 * vgaint), 6 * vgaint)
         Dim x As Integer
         If showlegend = True Then
             If landscape = True Then
                 For x = 0 To xAxis.Length - 1
-                    grfx.FillRectangle(New SolidBrush(GetColor(x)), ptitmstart.X, ptitmstart.Y, 15 * vgaint, 10 * vgaint)
-                    grfx.DrawRectangle(New Pen(Color.Black), ptitmstart.X, ptitmstart.Y, 15 * vgaint, 10 * vgaint)
+                    Dim fillbrush As New SolidBrush(GetColor(x))
+                    grfx.FillRectangle(fillbrush, ptitmstart.X, ptitmstart.Y, 15 * vgaint, 10 * vgaint)
+                    fillbrush.Dispose()
+                    grfx.DrawRectangle(outlinepen, ptitmstart.X, ptitmstart.Y, 15 * vgaint, 10 * vgaint)
                     Dim itmname As String
                     ' Names over 13 characters become the first 11 plus "..", 13 in all.
                     If xAxis(x).ToString.Length > 13 Then
@@ -396,7 +416,7 @@ nextitm:
                     Else
                         itmname = xAxis(x).ToString
                     End If
-                    grfx.DrawString(itmname, New Font("Tahoma", 8, FontStyle.Regular), New SolidBrush(Color.Black), ptitm.X, ptitm.Y + (3 * vgaint))
+                    grfx.DrawString(itmname, itmfont, textbrush, ptitm.X, ptitm.Y + (3 * vgaint))
                     ptitmstart.Y += 15 * vgaint
                     ptitm.Y += 15 * vgaint
                 Next
@@ -409,8 +429,10 @@ nextitm:
                         ptitmstart = New Point(104 * vgaint, 192 * vgaint)
                         ptitm = New Point(124 * vgaint, 188 * vgaint)
                     End If
-                    grfx.FillRectangle(New SolidBrush(GetColor(x)), ptitmstart.X, ptitmstart.Y, 15 * vgaint, 10 * vgaint)
-                    grfx.DrawRectangle(New Pen(Color.Black), ptitmstart.X, ptitmstart.Y, 15 * vgaint, 10 * vgaint)
+                    Dim fillbrush As New SolidBrush(GetColor(x))
+                    grfx.FillRectangle(fillbrush, ptitmstart.X, ptitmstart.Y, 15 * vgaint, 10 * vgaint)
+                    fillbrush.Dispose()
+                    grfx.DrawRectangle(outlinepen, ptitmstart.X, ptitmstart.Y, 15 * vgaint, 10 * vgaint)
                     Dim itmname As String
                     If xAxis(x).ToString.Length > 13 Then
                         itmname = xAxis(x).ToString.Substring(0, 11)
@@ -418,7 +440,7 @@ nextitm:
                     Else
                         itmname = xAxis(x).ToString
                     End If
-                    grfx.DrawString(itmname, New Font("Tahoma", 8, FontStyle.Regular), New SolidBrush(Color.Black), ptitm.X, ptitm.Y + (3 * vgaint))
+                    grfx.DrawString(itmname, itmfont, textbrush, ptitm.X, ptitm.Y + (3 * vgaint))
                     ptitmstart.Y += 15 * vgaint
                     ptitm.Y += 15 * vgaint
                 Next
@@ -428,7 +450,7 @@ nextitm:
         Dim colspacing As Integer = col - col / 3
 
         'highest point
-        For Each d As Integer In yAxis
+        For Each d As Decimal In yAxis
             If d > highestPoint Then
                 highestPoint = d
             End If
@@ -436,7 +458,8 @@ nextitm:
         ' Scales the tallest bar to thigh. Example: with vgaint 1 and a highest value of 600 this
         ' gives 0.275, so a 600 bar is 170 high, starts at y 18 and ends at 188, 5 pixels below
         ' the 183 baseline.
-        Dim pvalue As Double = thigh / highestPoint
+        Dim pvalue As Double = 0
+        If highestPoint > 0 Then pvalue = thigh / highestPoint
         For c = 0 To yAxis.Length - 1
             Dim bar As New PictureBox
             pncharts.Controls.Add(bar)
@@ -468,6 +491,12 @@ nextitm:
         Next
         Dim blackpen As New Pen(Color.Black)
         grfx.DrawRectangle(blackpen, 1 * vgaint, 1 * vgaint, Me.Width - (2 * vgaint), (186 * vgaint) + 1)
+        blackpen.Dispose()
+        outlinepen.Dispose()
+        textbrush.Dispose()
+        itmfont.Dispose()
+        titlefont.Dispose()
+        grfx.Dispose()
 
         pbox.Image = bmp
     End Sub
@@ -537,9 +566,18 @@ nextitm:
         Dim bmp As New Bitmap(lbitminfo.Width, lbitminfo.Height)
         Dim grfx As Graphics = Graphics.FromImage(bmp)
         grfx.Clear(pb.BackColor)
-        grfx.DrawString(pb.Tag, New Font("Tahoma", 8, FontStyle.Bold), New SolidBrush(getchartforecolor(pb.BackColor)), 2 * vgaint, 1)
-        grfx.DrawRectangle(New Pen(Color.Black), 0, 0, lbitminfo.Width - 1, lbitminfo.Height - 1)
+        Dim tagfont As New Font("Tahoma", 8, FontStyle.Bold)
+        Dim tagbrush As New SolidBrush(getchartforecolor(pb.BackColor))
+        Dim tagpen As New Pen(Color.Black)
+        grfx.DrawString(pb.Tag, tagfont, tagbrush, 2 * vgaint, 1)
+        grfx.DrawRectangle(tagpen, 0, 0, lbitminfo.Width - 1, lbitminfo.Height - 1)
+        tagfont.Dispose()
+        tagbrush.Dispose()
+        tagpen.Dispose()
+        grfx.Dispose()
+        Dim oldimage As Image = lbitminfo.Image
         lbitminfo.Image = bmp
+        If Not oldimage Is Nothing Then oldimage.Dispose()
         pncharts.Controls.Add(lbitminfo)
         ' Keeps the popup inside the right edge. The popup sits 16 pixels above the top of the
         ' bar.
@@ -571,11 +609,11 @@ nextitm:
     ''' </summary>
     Private Sub frmcharts_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         setchartcolors()
+        If Form1.vga = True Then vgaint = 2
         drawincomevsexpenses()
         ' From here on, resize and legend toggles may redraw. Before Load finishes they only
         ' update state.
         formloaded = True
-        If Form1.vga = True Then vgaint = 2
         Cursor.Current = Cursors.Default
         Cursor.Hide()
 
