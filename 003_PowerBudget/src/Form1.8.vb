@@ -371,8 +371,8 @@ Partial Public Class Form1
                                         rtnArray.Add(tempdate)
                                     Else
                                         Dim adjdate As Date
-                                        ' For yearly patterns a weekend date always moves back to
-                                        ' Friday, even on the first days of the month.
+                                        ' For yearly patterns a weekend date moves back to Friday,
+                                        ' unless that leaves the month; then it moves on to Monday.
                                         Select Case tempdate.DayOfWeek
                                             Case DayOfWeek.Sunday
                                                 Dim t As TimeSpan = New TimeSpan(2, 0, 0, 0)
@@ -381,6 +381,7 @@ Partial Public Class Form1
                                                 Dim t As TimeSpan = New TimeSpan(1, 0, 0, 0)
                                                 adjdate = tempdate.Subtract(t)
                                         End Select
+                                        If adjdate.Month <> tempdate.Month Then adjdate = tempdate.AddDays(If(tempdate.DayOfWeek = DayOfWeek.Sunday, 1, 2))
                                         rtnArray.Add(adjdate)
                                     End If
                                 Else
@@ -404,6 +405,7 @@ Partial Public Class Form1
                                             Dim t As TimeSpan = New TimeSpan(1, 0, 0, 0)
                                             adjdate = sdate.Subtract(t)
                                     End Select
+                                    If adjdate.Month <> sdate.Month Then adjdate = sdate.AddDays(If(sdate.DayOfWeek = DayOfWeek.Sunday, 1, 2))
                                     rtnArray.Add(adjdate)
                                 End If
                             Else
