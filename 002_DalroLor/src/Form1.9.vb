@@ -14,7 +14,7 @@ Partial Public Class Form1
             Dim patternstring As Object()
             patternstring = getpatternstring(advancedstring)
             Dim monthly As Decimal
-            ' For day, week and month units the yearly count is stored in an Integer, so the
+            ' For day and week units the yearly count is stored in an Integer, so the
             ' division is rounded to a whole number. Every 3 days gives 365 / 3 = 121.67, rounded
             ' to 122, and 60 * 122 / 12 = 610 a month.
             If patternstring(1) = repeatpattern.repeattype.days Then
@@ -32,7 +32,7 @@ Partial Public Class Form1
                 Dim occurences As Integer = 52 / patternstring(0)
                 monthly = (amount * occurences) / 12
             ElseIf patternstring(1) = repeatpattern.repeattype.months Then
-                Dim occurences As Integer = 12 / patternstring(0)
+                Dim occurences As Decimal = 12 / patternstring(0)
                 monthly = (amount * occurences) / 12
             ElseIf patternstring(1) = repeatpattern.repeattype.years Then
                 ' The year count is a Decimal, so fractions are kept. Every 2 years gives 0.5 a
