@@ -425,7 +425,9 @@ Partial Public Class Form1
         sortbought()
         pndatagrid.BringToFront()
         lvdisplay.BringToFront()
+        Dim oldheader As Image = pbheaderr.Image
         pbheaderr.Image = New System.Drawing.Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Power_Budget.picshopping.jpg"))
+        If oldheader IsNot Nothing Then oldheader.Dispose()
         Me.Refresh()
         sb1.Visible = True
         lvdisplay.Focus()
@@ -456,7 +458,9 @@ Partial Public Class Form1
 
         pndatagrid.BringToFront()
         lvincbils.BringToFront()
+        Dim oldheader As Image = pbheaderr.Image
         pbheaderr.Image = New System.Drawing.Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream("Power_Budget.picexpense.jpg"))
+        If oldheader IsNot Nothing Then oldheader.Dispose()
         sb1.Visible = True
 
         Me.Refresh()
