@@ -29,7 +29,7 @@ Public Class frmsettings
         For Each prof In profiles
             ' Only the name without its extension is shown, for example "home.ppb" gives "home".
             ' setprofiletoload adds the folder and extension back.
-            cbprofiletoload.Items.Add(prof.Name.Replace(prof.Extension, ""))
+            cbprofiletoload.Items.Add(Path.GetFileNameWithoutExtension(prof.Name))
         Next
 
     End Sub
@@ -92,7 +92,7 @@ Public Class frmsettings
         Call loadsettings()
         Dim strprofile As String
         Dim profl As New System.IO.FileInfo(loader.profiletoload)
-        strprofile = profl.Name.Replace(profl.Extension, "")
+        strprofile = Path.GetFileNameWithoutExtension(profl.Name)
 
         ' showreg decides whether the dialog opens on the Register tab or the General tab. Selecting
         ' the tab shows its page; BringToFront would reorder Mono's tabs and show another page.
@@ -260,7 +260,7 @@ Public Class frmsettings
         loader.startprofile = regKey.GetValue("SP", loader.startprofile)
         Dim prof As New System.IO.FileInfo(loader.startprofile)
 
-        cbprofiletoload.Text = prof.Name.Replace(prof.Extension, "")
+        cbprofiletoload.Text = Path.GetFileNameWithoutExtension(prof.Name)
         ' Falls back to False instead of the current loader value.
         loader.enablesync = regKey.GetValue("EnableSync", False)
         chenablesync.Checked = loader.enablesync

@@ -72,9 +72,9 @@ Public Class profiles
             ' The default is matched by the full path stored in Tag, e.g. "Home.ppb" is shown as
             ' "Home (Default)".
             If fileinfo.FullName = startprofile.Replace("\", IO.Path.DirectorySeparatorChar) Then
-                item.Text = fileinfo.Name.Replace(fileinfo.Extension, "") + " (Default)"
+                item.Text = IO.Path.GetFileNameWithoutExtension(fileinfo.Name) + " (Default)"
             Else
-                item.Text = fileinfo.Name.Replace(fileinfo.Extension, "")
+                item.Text = IO.Path.GetFileNameWithoutExtension(fileinfo.Name)
             End If
 
             ListView1.Items.Add(item)

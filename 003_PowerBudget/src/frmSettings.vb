@@ -74,7 +74,7 @@ Public Class frmSettings
         Dim masterFolder As New DirectoryInfo(sDirPath)
         profiles = masterFolder.GetFiles("*.ppb")
         For Each fi In profiles
-            Me.cbprofiletoload.Items.Add(fi.Name.Replace(fi.Extension, ""))
+            Me.cbprofiletoload.Items.Add(Path.GetFileNameWithoutExtension(fi.Name))
         Next
     End Sub
 
@@ -110,7 +110,7 @@ Public Class frmSettings
             pnregister.Visible = False
         End If
         Dim tf As New FileInfo(profiletoload)
-        Dim teloadedprofile As String = tf.Name.Replace(tf.Extension, "")
+        Dim teloadedprofile As String = Path.GetFileNameWithoutExtension(tf.Name)
 
         'do access select tab - saves time
         If showreg Then
@@ -190,7 +190,7 @@ Public Class frmSettings
 
         startprofile = CStr(key.GetValue("SP", startprofile))
         Dim tf As New FileInfo(startprofile)
-        cbprofiletoload.Text = tf.Name.Replace(tf.Extension, "")
+        cbprofiletoload.Text = Path.GetFileNameWithoutExtension(tf.Name)
         registername = getregname()
         registerkey = CStr(key.GetValue("RK", registerkey))
         txregisterkey.Text = registerkey
