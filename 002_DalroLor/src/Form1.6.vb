@@ -194,7 +194,8 @@ Partial Public Class Form1
                                         Else
                                             Dim workingdate As Date
                                             ' Saturday moves back one day and Sunday two, both
-                                            ' landing on the preceding Friday.
+                                            ' landing on the preceding Friday, unless that leaves
+                                            ' the month; then they move on to Monday.
                                             Select Case origdate.DayOfWeek
                                                 Case DayOfWeek.Sunday
                                                     Dim workspan As New TimeSpan(2, 0, 0, 0)
@@ -203,6 +204,7 @@ Partial Public Class Form1
                                                     Dim workspan As New TimeSpan(1, 0, 0, 0)
                                                     workingdate = origdate.Subtract(workspan)
                                             End Select
+                                            If workingdate.Month <> origdate.Month Then workingdate = origdate.AddDays(If(origdate.DayOfWeek = DayOfWeek.Sunday, 1, 2))
                                             monthdates.Add(workingdate)
                                         End If
                                     Else
@@ -231,6 +233,7 @@ Partial Public Class Form1
                                             Dim workspan As New TimeSpan(1, 0, 0, 0)
                                             workingdate = startdate.Subtract(workspan)
                                     End Select
+                                    If workingdate.Month <> startdate.Month Then workingdate = startdate.AddDays(If(startdate.DayOfWeek = DayOfWeek.Sunday, 1, 2))
                                     monthdates.Add(workingdate)
                                 End If
                             Else
@@ -241,9 +244,9 @@ Partial Public Class Form1
             End Select
             Return monthdates
         Catch ex As Exception
-            ' After any failure the user sees this message and the function returns Nothing, not
-            ' an empty list.
+            ' After any failure the user sees this message and the function returns an empty list.
             MsgBox("Error loading calendar days")
+            Return New ArrayList
         End Try
     End Function
     ''' <summary>
