@@ -81,13 +81,33 @@ Public Class MoneyTests
     <Fact>
     Public Sub NewExpenseIsSavedToTheProfile()
         Dim f = Program.Start()
-        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        ' A frequency picked while the amount is still empty leaves the monthly figure to the save.
+        Add(f.tsnewexpense, Sub(x)
+                                Dim b = CType(x, billitem)
+                                Dialogs.Type(b.txbillamount, "")
+                                b.cbbillfrequency.Focus()
+                                Try
+                                    b.cbbillfrequency.SelectedItem = "Weekly"
+                                Catch ex As Exception
+                                    Dialogs.Errors.Add(ex)
+                                End Try
+                                Expense("Rent", "500", "Bank", "Monthly")(x)
+                            End Sub)
         Dim row = Assert.Single(f.Ds.Bills.Rows.Cast(Of DataRow)())
         Assert.Equal(500D, CDec(row("Amount")))
         Assert.Equal(500D, CDec(row("Monthly Amount")))
         Assert.Equal("1:2:True", row("advancedpattern"))
         Assert.Contains("<Name>Rent</Name>", File.ReadAllText(loader.profiletoload))
         Assert.Equal("Expenses", f.lbshowing.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AProfileThatFailsToLoadIsNotOverwritten()
+        Directory.CreateDirectory(Path.Combine(Program.Folder, "Data"))
+        File.WriteAllText(loader.profiletoload, "<ds><Bills>")
+        Dim f = Program.Start()
+        Add(f.tsnewexpense, Expense("Rent", "500", "Bank", "Monthly"))
+        Assert.Equal("<ds><Bills>", File.ReadAllText(loader.profiletoload))
     End Sub
 
     <Fact>
@@ -368,6 +388,7 @@ Public Class MoneyTests
         Dim row = f.Ds.Bills.Rows(0)
         Assert.Equal("2:2:False", row("advancedpattern"))
         Assert.Equal(50D, CDec(row("Monthly Amount")))
+        Assert.Equal(50D, f.getmonthlyamount(1200D, "24:2:False"))
     End Sub
 
     <Fact>
@@ -402,6 +423,7 @@ Public Class MoneyTests
         Dim start As New Date(2025, 1, 6)
         data.Bills.Rows.Add("Weekly", 10D, "Bank", "Cheque", "Weekly", "Rent", start, start, 0D, "", Now, "1:1:False")
         data.Bills.Rows.Add("Yearly", 100D, "Bank", "Cheque", "Yearly", "Rent", start, start, 0D, "", Now, "1:3:False")
+        data.Bills.Rows.Add("Yearly on a Saturday 1st", 100D, "Bank", "Cheque", "Yearly", "Rent", #8/1/2026#, #8/1/2026#, 0D, "", Now, "1:3:True")
         data.Income.Rows.Add("Every 3 days", 1D, "Bank", "Cash", "Advanced", "Other", start, start, 0D, "", Now, "3:0:False")
         Directory.CreateDirectory(Path.Combine(Program.Folder, "Data"))
         data.WriteXml(Path.Combine(Program.Folder, "Data", "Data.ppb"))
@@ -415,6 +437,9 @@ Public Class MoneyTests
         Dim day = f.getday(New Date(2025, 1, 13), Form1.lnth.day)
         Assert.Equal(10D, CDec(day(0)))
         Assert.Equal(0D, CDec(day(1)))
+        ' A weekend date that moving back to Friday would take out of its month moves on to Monday.
+        Dim dates = f.getmonthpaydates(False, CInt(f.Ds.Bills.Rows(2)("ID")), New Date(2026, 8, 1))
+        Assert.Equal({3}, dates.Cast(Of Date)().Select(Function(d) d.Day).ToArray())
     End Sub
 
     <Fact>

@@ -317,6 +317,8 @@ Public Class DeviceTests
     <Fact>
     Public Sub ChartsAndCalendarOpen()
         Dim f = Device.Start()
+        ' The shopping list is not priced yet, so its charts have no height to scale to.
+        f.Ds.Shopping.Rows(0)("TotalCost") = 0D
         Dim charts As String = Nothing, calendar As String = Nothing
         Dim days As String = Nothing, ratio As Double, alpha As Integer = -1
         Using d As New Dialogs(Sub(x)
@@ -346,6 +348,7 @@ Public Class DeviceTests
             Device.Menu(f, "Show Calendar")
             Assert.Empty(Dialogs.Errors)
             Assert.DoesNotContain(d.Shown, Function(s) s.StartsWith("error"))
+            Assert.Equal(2, d.Shown.Count)
         End Using
         Assert.NotNull(charts)
         ' Income (2000) stands four times as tall as Expenses (500), in the colour the code gives it.
@@ -362,6 +365,7 @@ Public Class DeviceTests
         Dim data As New ds()
         Dim start As New Date(2025, 1, 6)
         data.Bills.Rows.Add("Weekly", 10D, "Bank", "Cash", "Weekly", "Rent", start, start, 0D, "", Now, "1:1:False")
+        data.Bills.Rows.Add("Yearly on a Saturday 1st", 100D, "Bank", "Cash", "Yearly", "Rent", #8/1/2026#, #8/1/2026#, 0D, "", Now, "1:3:True")
         data.Income.Rows.Add("Every 3 days", 1D, "Bank", "Cash", "Advanced", "Other", start, start, 0D, "", Now, "3:0:False")
         data.WriteXml(Path.Combine(Device.Folder, "Data.ppb"))
         Dim f = Device.Start()
@@ -374,7 +378,11 @@ Public Class DeviceTests
         Assert.Equal(Math.Round(10D * 52 / 12, 2), Math.Round(f.getmonthlyamount("Weekly", 10D, "1:1:False"), 2))
         Assert.Equal(Math.Round(50D * 122 / 12, 2), Math.Round(f.getmonthlyamount("Advanced", 50D, "3:0:False"), 2))
         Assert.Equal(100D, f.getmonthlyamount("Yearly", 1200D, "1:3:False"))
+        Assert.Equal(50D, f.getmonthlyamount("Advanced", 1200D, "24:2:False"))
         Dim dates = f.getmonthpaydates(False, CInt(f.Ds.Bills.Rows(0)("ID")), New Date(2025, 2, 1))
         Assert.Equal({3, 10, 17, 24}, dates.Cast(Of Date)().Select(Function(d) d.Day).ToArray())
+        ' A weekend date that moving back to Friday would take out of its month moves on to Monday.
+        dates = f.getmonthpaydates(False, CInt(f.Ds.Bills.Rows(1)("ID")), New Date(2026, 8, 1))
+        Assert.Equal({3}, dates.Cast(Of Date)().Select(Function(d) d.Day).ToArray())
     End Sub
 End Class
