@@ -316,16 +316,7 @@ endloop:
                                                 Dim tspan As New TimeSpan(1, 0, 0, 0)
                                                 tdate = calstart.Subtract(tspan)
                                         End Select
-                                        If tdate.Month <> calstart.Month Then
-                                            ' On the 1st or 2nd, a weekend date moves forward to
-                                            ' Monday instead, so it stays in the month.
-                                            Select Case calstart.DayOfWeek
-                                                Case System.DayOfWeek.Sunday
-                                                    tdate = calstart.AddDays(1)
-                                                Case System.DayOfWeek.Saturday
-                                                    tdate = calstart.AddDays(2)
-                                            End Select
-                                        End If
+                                        If tdate.Month <> calstart.Month Then tdate = calstart.AddDays(If(calstart.DayOfWeek = System.DayOfWeek.Sunday, 1, 2))
                                         paydates.Add(tdate)
 
                                     End If
