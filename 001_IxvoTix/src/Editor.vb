@@ -101,7 +101,7 @@ Public Class Editor
         End If
         ' When the open list was the one removed, the first remaining list is loaded. If none
         ' remain, editing is disabled until a new list is made.
-        If lbcat.Text = mnitem.Text Then
+        If Msg = DialogResult.Yes AndAlso lbcat.Text = mnitem.Text Then
             If mnlists.MenuItems.Count > 0 Then
                 Dim mnpnt As MenuItem
                 For Each mnpnt In mnlists.MenuItems
@@ -377,6 +377,7 @@ Public Class Editor
                 newlst.ShowDialog()
                 newlst.Dispose()
                 If main.newcatname = "" Then Exit Sub
+                checkchanges()
                 lbwords.Items.Clear()
                 ' Saving the empty list creates the file, so loadfromfile and loadgames then find
                 ' it.

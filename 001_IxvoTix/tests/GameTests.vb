@@ -234,11 +234,19 @@ Public Class GameTests
 
     <Fact>
     Public Sub DeleteListAfterConfirmation()
+        Dim kept As String = Nothing
         Using d = InEditor(Sub(ed)
+                               ' Refresh drops a long word, an edit; No keeps the open list and the edit.
+                               Dialogs.FindMenu(ed.mnlists.MenuItems, "Fruit").PerformClick()
+                               ed.MenuItem1.PerformClick()
+                               Dialogs.FindMenu(ed.mndeletelist.MenuItems, "Fruit").PerformClick()
+                               kept = ed.lbcat.Text & ed.lbwords.Items.Count
                                Dialogs.FindMenu(ed.mndeletelist.MenuItems, "Animal").PerformClick()
                                ed.Close()
-                           End Sub, Dialogs.Press("Yes"))
-            Assert.Contains("delete the Category 'Animal'", d.Shown(1))
+                           End Sub, Dialogs.Press("No"), Dialogs.Press("Yes"), Dialogs.Press("No"))
+            Assert.Equal("Fruit2", kept)
+            Assert.Contains("delete the Category 'Animal'", d.Shown(2))
+            Assert.Contains("save the Changes", d.Shown.Last())
             Assert.False(File.Exists(Path.Combine(words, "Animal.lwg")))
             Assert.True(File.Exists(Path.Combine(words, "Fruit.lwg")))
         End Using
