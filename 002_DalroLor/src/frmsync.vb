@@ -28,6 +28,11 @@ Public Class frmsync
     ''' desktop copy wins in "Replace newer file" mode.
     ''' </summary>
     Dim desktopnewest As Boolean = True
+    ''' <summary>
+    ''' Set when a side cannot be read or a copy fails, so dosyncmode reports the error instead of
+    ''' a completed sync.
+    ''' </summary>
+    Dim syncfailed As Boolean = False
     Dim newdevicefile As String
     Dim olddevicefile As String
     Dim desktopfile As String = loader.profiletoload
@@ -70,6 +75,7 @@ Public Class frmsync
                 MsgBox("No Device connected")
                 Me.DialogResult = Windows.Forms.DialogResult.Cancel
                 Me.Close()
+                Exit Sub
             End If
 
             Dim RAPI As New OpenNETCF.Desktop.Communication.RAPI
@@ -105,11 +111,13 @@ Public Class frmsync
             Catch ex As Exception
                 MsgBox("No Device connected")
                 Me.Close()
+                Exit Sub
             End Try
 
         Catch ex As Exception
             MsgBox("No Device connected")
             Me.Close()
+            Exit Sub
 
         End Try
 
@@ -211,8 +219,13 @@ Public Class frmsync
                 defaultsync()
         End Select
 
-        ' Runs after every mode, so the device's modified and last-sync stamps are rewritten even
-        ' when a mode's copy failed inside its own catch.
+        ' A mode whose copy or read failed sets syncfailed, and the device's stamps are left as
+        ' they were.
+        If syncfailed Then
+            MsgBox("Error syncing with the device")
+            Me.Close()
+            Exit Function
+        End If
         loader.datachanged = True
         lbstatus.Text = "Sync Complete! - Click 'OK' to close this window"
         setmodifiedondevice()
@@ -246,7 +259,7 @@ Public Class frmsync
             System.Threading.Thread.Sleep(2000)
             pbsync.Value = 10
         Catch ex As Exception
-
+            syncfailed = True
         End Try
 
     End Function
@@ -272,7 +285,7 @@ Public Class frmsync
             System.Threading.Thread.Sleep(2000)
             pbsync.Value = 10
         Catch ex As Exception
-
+            syncfailed = True
         End Try
 
 
@@ -300,6 +313,7 @@ Public Class frmsync
         ' them.
         copyfilesfromdevice()
         loaddatafrombothfiles()
+        If syncfailed Then Exit Function
         filldeletelist()
         mergebills()
         mergeincome()
@@ -498,18 +512,19 @@ Public Class frmsync
             ' the local path, then the device path.
             RAPI.CopyFileFromDevice(Application.StartupPath & "\Tempdev.hof", olddevicefile, True)
         Catch ex As Exception
-
+            syncfailed = True
         End Try
 
     End Sub
 
     Sub loaddatafrombothfiles()
         Try
-            ' Exceptions are swallowed. An unreadable file leaves its DataSet without tables, and
-            ' the merges then exit early on Nothing.
+            ' An unreadable desktop file with content stops the sync, so it is not overwritten. An
+            ' empty one, as a new profile is, and an unreadable device copy leave their tables
+            ' empty.
             profiledata.ReadXml(profiletoload)
         Catch ex As Exception
-
+            If mfile.Exists AndAlso mfile.Length > 0 Then syncfailed = True
         End Try
 
         Try
@@ -744,12 +759,14 @@ Public Class frmsync
 
             Dim RAPI As New RAPI
             Try
-                RAPI.CreateDeviceDirectory(devicefolder.Text & "\newdata")
+                If RAPI.DeviceFileExists(devicefolder.Text & "\newdata") = False Then
+                    RAPI.CreateDeviceDirectory(devicefolder.Text & "\newdata")
+                End If
                 RAPI.CopyFileToDevice(desktopfile, newdevicefile, True)
                 System.Threading.Thread.Sleep(2000)
                 pbsync.Value = 10
             Catch ex As Exception
-
+                syncfailed = True
             End Try
 
         Else
@@ -771,7 +788,7 @@ Public Class frmsync
                 pbsync.Value = 10
                 System.Threading.Thread.Sleep(1000)
             Catch ex As Exception
-
+                syncfailed = True
             End Try
 
         End If

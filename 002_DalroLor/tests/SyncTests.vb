@@ -18,6 +18,7 @@ Public Class SyncTests
             File.Delete(f)
         Next
         If Directory.Exists(Path.Combine(deviceFolder, "newdata")) Then Directory.Delete(Path.Combine(deviceFolder, "newdata"), True)
+        File.Delete(Path.Combine(deviceFolder, "newdata"))
         Power_Budget.mainload.startprofile = Power_Budget.mainload.GetAppPath() & "Data.ppb"
         Power_Budget.mainload.profiletoload = Power_Budget.mainload.startprofile
     End Sub
@@ -144,6 +145,39 @@ Public Class SyncTests
             Assert.Contains("Error locating the setup file", d.Shown(1))
         End Using
     End Sub
+
+    ''' <summary>Syncs once and gives the last dialog shown.</summary>
+    Private Function FailedSync(ByVal f As Form1) As String
+        Using d As New Dialogs(Sub(x)
+                                   CType(x, frmsync).OK_Button.PerformClick()
+                                   If x.Visible Then x.Close()
+                               End Sub, Dialogs.Press("OK"))
+            Dialogs.Click(f.syncbutton)
+            Dialogs.Pump(100)
+            Return d.Shown.Last()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ASyncThatCannotReadOrCopyASideSaysSoAndStampsNothing()
+        StartDevice()
+        Directory.CreateDirectory(Path.Combine(Program.Folder, "Data"))
+        File.WriteAllText(loader.profiletoload, "<ds><Bills>")
+        Dim settings = Registry.LocalMachine.CreateSubKey("Software\Minedex Design\Power Budget")
+        settings.SetValue("EnableSync", True)
+        settings.Close()
+        Dim f = Program.Start()
+        ' A desktop profile that cannot be read is not merged over.
+        Assert.EndsWith("Error syncing with the device", FailedSync(f))
+        Assert.Equal("<ds><Bills>", File.ReadAllText(loader.profiletoload))
+        Assert.False(Directory.Exists(Path.Combine(deviceFolder, "newdata")))
+        ' A copy to the device that fails: a file stands where the newdata folder goes.
+        File.WriteAllText(Path.Combine(deviceFolder, "newdata"), "")
+        loader.devicesyncmode = 2
+        Assert.EndsWith("Error syncing with the device", FailedSync(f))
+        Assert.Null(Registry.LocalMachine.OpenSubKey("Software\Minedex Power Budget").GetValue("lastSync_Data"))
+    End Sub
+
     Private Shared Sub Bill(ByVal data As DataSet, ByVal id As Integer, ByVal name As String, ByVal updated As Date)
         Dim row = data.Tables("Bills").NewRow()
         row.ItemArray = {name, 10D, "Bank", "Cheque", "Monthly", "Rent", Today, Today, 10D, "", updated, "1:2:False", id}
